@@ -1,0 +1,63 @@
+Imports Awesomium.Core
+Imports Awesomium.Windows.Forms
+Public Class ExternalPreview
+    Public Sub New(url As String, Optional size As Size = Nothing)
+        InitializeComponent()
+        Me.WebControl1.Source = New Uri(url)
+        ' Size is a structure, so Nothing means 0 by 0, and only that empty size leaves the window
+        ' sizable.
+        If size <> Nothing Then 'Set sizw for preview
+            ' Fix the border before measuring, since changing the border style changes the client
+            ' area the docked control fills.
+            Me.FormBorderStyle = Windows.Forms.FormBorderStyle.FixedSingle
+            Dim inc As Integer
+            If size.Width > WebControl1.Width + 1 Then
+                inc = 1
+            Else
+                inc = -1
+            End If
+            ' The docked control follows the form one pixel per step and stops one short of the
+            ' request, so 800 gives a control 799 wide.
+            While WebControl1.Width + 1 <> size.Width
+                Me.Width = Me.Width + inc
+            End While
+
+            If size.Height > WebControl1.Height + 1 Then
+                inc = 1
+            Else
+                inc = -1
+            End If
+            While WebControl1.Height + 1 <> size.Height
+                Me.Height = Me.Height + inc
+            End While
+        Else
+            Me.FormBorderStyle = Windows.Forms.FormBorderStyle.Sizable
+        End If
+    End Sub
+    Public Sub UpdatePage(url As String, Optional size As Size = Nothing)
+        Me.WebControl1.Source = New Uri(url)
+        If size <> Nothing Then 'Set sizw for preview
+            Me.FormBorderStyle = Windows.Forms.FormBorderStyle.FixedSingle
+            Dim inc As Integer
+            If size.Width > WebControl1.Width + 1 Then
+                inc = 1
+            Else
+                inc = -1
+            End If
+            While WebControl1.Width + 1 <> size.Width
+                Me.Width = Me.Width + inc
+            End While
+
+            If size.Height > WebControl1.Height + 1 Then
+                inc = 1
+            Else
+                inc = -1
+            End If
+            While WebControl1.Height + 1 <> size.Height
+                Me.Height = Me.Height + inc
+            End While
+        Else
+            Me.FormBorderStyle = Windows.Forms.FormBorderStyle.Sizable
+        End If
+    End Sub
+End Class
