@@ -26,7 +26,8 @@ Public Class AppCreateForm
         End If
         Try
             IO.File.WriteAllText(Path & "\" & Me.TextBox1.Text & "\info.txt", Me.TextBox2.Text)
-            Me.PictureBox1.Image.Save(Path & "\" & Me.TextBox1.Text & "\image.png")
+            ' The picture library opens the file itself, so the path takes this system's separator.
+            Me.PictureBox1.Image.Save((Path & "\" & Me.TextBox1.Text & "\image.png").Replace("\", IO.Path.DirectorySeparatorChar))
         Catch ex As Exception
             MsgBox("The app could not save!")
         End Try

@@ -49,7 +49,7 @@ Namer:  name = InputBox("What do you want to name your website?", "CodeLab", "My
         File.WriteAllText(MainDirPath & "\" & name & "\" & "main.css", DefaultCSS)
         File.WriteAllText(MainDirPath & "\" & name & "\" & "script.js", DefaultJS)
         File.WriteAllText(MainDirPath & "\" & name & "\" & name & ".wbs", "")
-        My.Resources.codelab_icon.Clone.Save(MainDirPath & "\" & name & "\favicon.ico", Imaging.ImageFormat.Icon)
+        My.Resources.codelab_icon.Clone.Save((MainDirPath & "\" & name & "\favicon.ico").Replace("\", Path.DirectorySeparatorChar), Imaging.ImageFormat.Icon)
         Dim tp As New TabPage(name)
         tp.Controls.Add(New CodeLab.WebsiteEditor(Me, tp, MainDirPath & "\" & name, "") With {.Dock = DockStyle.Fill})
 
@@ -90,7 +90,7 @@ Namer:  name = InputBox("What do you want to name your extension?", "CodeLab", "
             End Select
             File.WriteAllText(MainDirPath & "\" & name & "\" & name & ".wbs", "")
             File.WriteAllText(MainDirPath & "\" & name & "\" & name & ".abext", "")
-            My.Resources.MelvaTra_Extensionicon.Clone.Save(MainDirPath & "\" & name & "\" & "image.png")
+            My.Resources.MelvaTra_Extensionicon.Clone.Save((MainDirPath & "\" & name & "\" & "image.png").Replace("\", Path.DirectorySeparatorChar))
             Dim tp As New TabPage(name)
             tp.Controls.Add(New CodeLab.WebsiteEditor(Me, tp, MainDirPath & "\" & name, type) With {.Dock = DockStyle.Fill})
 
