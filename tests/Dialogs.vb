@@ -2,13 +2,20 @@ Imports System.Reflection
 
 ''' <summary>
 ''' Answers the modal windows that a test's click opens, as a user would: message boxes,
-''' InputBox, file and folder dialogs and the program's own dialogs. Answers are taken in order;
-''' a message box with no answer waiting gets "OK". Every message box text is kept in Messages.
+''' InputBox, file and folder dialogs and the program's own dialogs. Answers are taken in order,
+''' each by the first window it fits; a message box that no answer fits gets "OK". Every message
+''' box text is kept in Messages, and a window left unanswered is closed after a while and named
+''' there too.
 ''' </summary>
 Public NotInheritable Class Dialogs
     Implements IDisposable
 
-    Private ReadOnly answers As New Queue(Of Action(Of Form))
+    Private Class Reply
+        Public Fits As Func(Of Form, Boolean)
+        Public Act As Action(Of Form)
+    End Class
+
+    Private ReadOnly answers As New Queue(Of Reply)
     Private ReadOnly seen As New Dictionary(Of Form, Date)
     Private WithEvents timer As New Timer With {.Interval = 30}
     Public ReadOnly Messages As New List(Of String)
@@ -17,9 +24,9 @@ Public NotInheritable Class Dialogs
         timer.Start()
     End Sub
 
-    ''' <summary>Clicks the button with this text on the next modal window.</summary>
+    ''' <summary>Clicks the button with this text on the next window that has one.</summary>
     Public Function Click(text As String) As Dialogs
-        Return Answer(Sub(f) FindButton(f, text).PerformClick())
+        Return Answer(Sub(f) FindButton(f, text).PerformClick(), Function(f) All(Of Button)(f).Any(Function(b) b.Text.Replace("&", "") = text))
     End Function
 
     ''' <summary>Types into the next InputBox and presses OK ("" cancels it).</summary>
@@ -48,9 +55,12 @@ Public NotInheritable Class Dialogs
                       End Sub)
     End Function
 
-    ''' <summary>Does anything with the next modal window, such as filling it and clicking.</summary>
-    Public Function Answer(action As Action(Of Form)) As Dialogs
-        answers.Enqueue(action)
+    ''' <summary>
+    ''' Does anything with the next modal window that fits, by default the next one that is no
+    ''' message box.
+    ''' </summary>
+    Public Function Answer(action As Action(Of Form), Optional fits As Func(Of Form, Boolean) = Nothing) As Dialogs
+        answers.Enqueue(New Reply With {.Act = action, .Fits = If(fits, Function(f) MessageText(f) Is Nothing)})
         Return Me
     End Function
 
@@ -60,22 +70,35 @@ Public NotInheritable Class Dialogs
         End Get
     End Property
 
+    Private Shared Function MessageText(f As Form) As String
+        Dim field As FieldInfo = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+        Return If(field Is Nothing, Nothing, CStr(field.GetValue(f)))
+    End Function
+
     Private Sub timer_Tick(sender As Object, e As EventArgs) Handles timer.Tick
-        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+        For Each f As Form In Application.OpenForms.Cast(Of Form).Reverse().ToList()
             If Not f.Modal OrElse Not f.Visible Then Continue For
-            ' A window is answered once, after it has stood for a moment, so that it has set itself up.
+            ' A window is answered after it has stood for a moment, so that it has set itself up.
             If Not seen.ContainsKey(f) Then seen(f) = Date.Now
-            If seen(f) = Date.MinValue OrElse Date.Now - seen(f) < TimeSpan.FromMilliseconds(150) Then Continue For
-            seen(f) = Date.MinValue
-            Dim text As FieldInfo = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
-            If text IsNot Nothing Then Messages.Add(CStr(text.GetValue(f)))
-            If answers.Count > 0 Then
-                answers.Dequeue()(f)
-            ElseIf text IsNot Nothing Then
+            Dim age As TimeSpan = Date.Now - seen(f)
+            If age < TimeSpan.FromMilliseconds(150) Then Return
+            If answers.Count > 0 AndAlso answers.Peek().Fits(f) Then
+                If MessageText(f) IsNot Nothing Then Messages.Add(MessageText(f))
+                answers.Dequeue().Act(f)
+            ElseIf MessageText(f) IsNot Nothing Then
+                Messages.Add(MessageText(f))
                 FindButton(f, "OK").PerformClick()
+            ElseIf age > TimeSpan.FromSeconds(5) Then
+                Messages.Add("unanswered: " & f.Text)
+                f.Close()
             End If
             Return
         Next
+    End Sub
+
+    ''' <summary>Clicks a control that is no button, such as a picture.</summary>
+    Public Shared Sub ClickOn(c As Control)
+        GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
     End Sub
 
     Public Shared Function FindButton(f As Control, text As String) As Button

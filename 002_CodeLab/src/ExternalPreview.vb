@@ -11,23 +11,23 @@ Public Class ExternalPreview
             ' area the docked control fills.
             Me.FormBorderStyle = Windows.Forms.FormBorderStyle.FixedSingle
             Dim inc As Integer
-            If size.Width > WebControl1.Width + 1 Then
+            If size.Width > WebControl1.Width Then
                 inc = 1
             Else
                 inc = -1
             End If
-            ' The docked control follows the form one pixel per step and stops one short of the
-            ' request, so 800 gives a control 799 wide.
-            While WebControl1.Width + 1 <> size.Width
+            ' The docked control follows the form one pixel per step until it has the size asked
+            ' for, so 800 gives a control 800 wide.
+            While WebControl1.Width <> size.Width
                 Me.Width = Me.Width + inc
             End While
 
-            If size.Height > WebControl1.Height + 1 Then
+            If size.Height > WebControl1.Height Then
                 inc = 1
             Else
                 inc = -1
             End If
-            While WebControl1.Height + 1 <> size.Height
+            While WebControl1.Height <> size.Height
                 Me.Height = Me.Height + inc
             End While
         Else
@@ -39,21 +39,21 @@ Public Class ExternalPreview
         If size <> Nothing Then 'Set sizw for preview
             Me.FormBorderStyle = Windows.Forms.FormBorderStyle.FixedSingle
             Dim inc As Integer
-            If size.Width > WebControl1.Width + 1 Then
+            If size.Width > WebControl1.Width Then
                 inc = 1
             Else
                 inc = -1
             End If
-            While WebControl1.Width + 1 <> size.Width
+            While WebControl1.Width <> size.Width
                 Me.Width = Me.Width + inc
             End While
 
-            If size.Height > WebControl1.Height + 1 Then
+            If size.Height > WebControl1.Height Then
                 inc = 1
             Else
                 inc = -1
             End If
-            While WebControl1.Height + 1 <> size.Height
+            While WebControl1.Height <> size.Height
                 Me.Height = Me.Height + inc
             End While
         Else

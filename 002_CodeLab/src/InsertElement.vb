@@ -161,8 +161,8 @@ Public Class InsertElement
                     Case Is = 2
                         tagletter = "h2"
                 End Select
-                ' Verdana at 10 points gives style="font-family:Verdana;font-size:10".
-                Clipboard.SetText("<" & tagletter & " style=""font-family:" & txtfont.Font.FontFamily.Name.ToString & ";font-size:" & txtfont.Font.Size.ToString & """>" & txttext.Text & "</" & tagletter & ">")
+                ' Verdana at 10 points gives style="font-family:Verdana;font-size:10pt".
+                Clipboard.SetText("<" & tagletter & " style=""font-family:" & txtfont.Font.FontFamily.Name.ToString & ";font-size:" & txtfont.Font.Size.ToString & "pt"">" & txttext.Text & "</" & tagletter & ">")
 
             Case Is = 1
                 If String.IsNullOrWhiteSpace(vidurl.Text) Then

@@ -100,7 +100,8 @@ Namer:  name = InputBox("What do you want to name your extension?", "CodeLab", "
 
     End Sub
     Public Sub OpenFile(Optional ByVal file As String = "")
-
+        OpenWebsite(Path.GetDirectoryName(file))
+        SelectedWebsiteTab.EditFile(file)
     End Sub
 
     Public Sub OpenWebsite(Optional ByVal file As String = "")

@@ -9,6 +9,8 @@ Public Class WebsiteEditor
 
     Public Sub New(ByVal frm As MainForm, ByVal tab As TabPage, ByVal path As String, Optional ByVal exttype As String = "")
         InitializeComponent()
+        myfrm = frm
+        mytab = tab
         dirpath = path
         ' A blank exttype leaves extensiontype as Nothing.
         If Not String.IsNullOrWhiteSpace(exttype) Then extensiontype = exttype
