@@ -17,6 +17,7 @@ Public NotInheritable Class Dialogs
 
     Private ReadOnly answers As New Queue(Of Reply)
     Private ReadOnly seen As New Dictionary(Of Form, Date)
+    Private ReadOnly answered As New HashSet(Of Form)
     Private WithEvents timer As New Timer With {.Interval = 30}
     Public ReadOnly Messages As New List(Of String)
 
@@ -82,9 +83,13 @@ Public NotInheritable Class Dialogs
             If Not seen.ContainsKey(f) Then seen(f) = Date.Now
             Dim age As TimeSpan = Date.Now - seen(f)
             If age < TimeSpan.FromMilliseconds(150) Then Return
+            If answered.Contains(f) Then Continue For
             If answers.Count > 0 AndAlso answers.Peek().Fits(f) Then
                 If MessageText(f) IsNot Nothing Then Messages.Add(MessageText(f))
-                answers.Dequeue().Act(f)
+                ' The answer runs after this tick, so that a window it opens is answered in turn.
+                Dim act As Action(Of Form) = answers.Dequeue().Act
+                answered.Add(f)
+                f.BeginInvoke(Sub() act(f))
             ElseIf MessageText(f) IsNot Nothing Then
                 Messages.Add(MessageText(f))
                 FindButton(f, "OK").PerformClick()
