@@ -91,7 +91,9 @@ Namespace FastColoredTextBoxNS
         Private Sub IndentSelectedLines(indent As Boolean)
             Dim all As String = Text
             Dim first As Integer = If(SelectionStart = 0, 0, all.LastIndexOf(vbLf, SelectionStart - 1) + 1)
-            Dim last As Integer = all.IndexOf(vbLf, SelectionStart + SelectionLength)
+            ' SelectedText.Length, not SelectionLength, which Mono's text box counts differently
+            ' across line breaks.
+            Dim last As Integer = all.IndexOf(vbLf, SelectionStart + SelectedText.Length)
             If last < 0 Then last = all.Length
             Dim lines() As String = all.Substring(first, last - first).Split(CChar(vbLf))
             For i As Integer = 0 To lines.Length - 1
@@ -120,7 +122,7 @@ Namespace FastColoredTextBoxNS
         ''' </summary>
         Friend Function FindNext(pattern As String) As Boolean
             If pattern = "" Then Return False
-            Dim index As Integer = Text.IndexOf(pattern, SelectionStart + SelectionLength, StringComparison.Ordinal)
+            Dim index As Integer = Text.IndexOf(pattern, SelectionStart + SelectedText.Length, StringComparison.Ordinal)
             If index < 0 Then index = Text.IndexOf(pattern, StringComparison.Ordinal)
             If index < 0 Then
                 MessageBox.Show("Not found: " & pattern, "Find")
