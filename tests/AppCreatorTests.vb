@@ -71,5 +71,6 @@ Public Class AppCreatorTests
         dialogs.Dispose()
         form.Dispose()
         Assert.Equal(0, dialogs.Pending)
+        Assert.DoesNotContain(dialogs.Messages, Function(m) m.StartsWith("failed: ") OrElse m.StartsWith("unanswered: "))
     End Sub
 End Class

@@ -60,5 +60,6 @@ Public MustInherit Class CodeLabTest
         Next
         form.Dispose()
         Assert.Equal(0, dialogs.Pending)
+        Assert.DoesNotContain(dialogs.Messages, Function(m) m.StartsWith("failed: ") OrElse m.StartsWith("unanswered: "))
     End Sub
 End Class

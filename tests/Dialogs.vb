@@ -2,8 +2,8 @@ Imports System.Reflection
 
 ''' <summary>
 ''' Answers the modal windows that a test's click opens, as a user would: message boxes,
-''' InputBox, file and folder dialogs and the program's own dialogs. Answers are taken in order,
-''' each by the first window it fits; a message box that no answer fits gets "OK". Every message
+''' InputBox, file and folder dialogs and the program's own dialogs. Each window takes the first
+''' answer that fits it; a message box that no answer fits gets "OK". Every message
 ''' box text is kept in Messages, and a window left unanswered is closed after a while and named
 ''' there too.
 ''' </summary>
@@ -15,7 +15,7 @@ Public NotInheritable Class Dialogs
         Public Act As Action(Of Form)
     End Class
 
-    Private ReadOnly answers As New Queue(Of Reply)
+    Private ReadOnly answers As New List(Of Reply)
     Private ReadOnly seen As New Dictionary(Of Form, Date)
     Private ReadOnly answered As New HashSet(Of Form)
     Private WithEvents timer As New Timer With {.Interval = 30}
@@ -36,7 +36,7 @@ Public NotInheritable Class Dialogs
                           If text = "" Then FindButton(f, "Cancel").PerformClick() : Return
                           All(Of TextBox)(f).First().Text = text
                           FindButton(f, "OK").PerformClick()
-                      End Sub)
+                      End Sub, Function(f) MessageText(f) Is Nothing AndAlso All(Of TextBox)(f).Any() AndAlso All(Of Button)(f).Any(Function(b) b.Text = "OK"))
     End Function
 
     ''' <summary>Chooses this file in the next open or save file dialog.</summary>
@@ -61,7 +61,7 @@ Public NotInheritable Class Dialogs
     ''' message box.
     ''' </summary>
     Public Function Answer(action As Action(Of Form), Optional fits As Func(Of Form, Boolean) = Nothing) As Dialogs
-        answers.Enqueue(New Reply With {.Act = action, .Fits = If(fits, Function(f) MessageText(f) Is Nothing)})
+        answers.Add(New Reply With {.Act = action, .Fits = If(fits, Function(f) MessageText(f) Is Nothing)})
         Return Me
     End Function
 
@@ -84,12 +84,20 @@ Public NotInheritable Class Dialogs
             Dim age As TimeSpan = Date.Now - seen(f)
             If age < TimeSpan.FromMilliseconds(150) Then Return
             If answered.Contains(f) Then Continue For
-            If answers.Count > 0 AndAlso answers.Peek().Fits(f) Then
+            Dim reply As Reply = answers.FirstOrDefault(Function(r) r.Fits(f))
+            If reply IsNot Nothing Then
                 If MessageText(f) IsNot Nothing Then Messages.Add(MessageText(f))
                 ' The answer runs after this tick, so that a window it opens is answered in turn.
-                Dim act As Action(Of Form) = answers.Dequeue().Act
+                answers.Remove(reply)
                 answered.Add(f)
-                f.BeginInvoke(Sub() act(f))
+                f.BeginInvoke(Sub()
+                                  Try
+                                      reply.Act(f)
+                                  Catch ex As Exception
+                                      Messages.Add("failed: " & ex.ToString())
+                                      f.Close()
+                                  End Try
+                              End Sub)
             ElseIf MessageText(f) IsNot Nothing Then
                 Messages.Add(MessageText(f))
                 FindButton(f, "OK").PerformClick()

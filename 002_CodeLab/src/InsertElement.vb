@@ -191,11 +191,12 @@ Public Class InsertElement
                 End If
             Case Is = 3
                 Dim tablecode As String = ""
-                ' The combo items are strings "1" to "20" used as loop bounds; 2 rows by 3 columns
-                ' gives two rows of three cells each.
-                For i = 1 To rows.SelectedItem
+                ' The combo items are strings "1" to "20", made whole numbers for the loop bounds
+                ' (Mono's late-bound loop takes no string limit); 2 rows by 3 columns gives two
+                ' rows of three cells each.
+                For i = 1 To CInt(rows.SelectedItem)
                     tablecode += "<tr>" & vbNewLine
-                    For j = 1 To columns.SelectedItem
+                    For j = 1 To CInt(columns.SelectedItem)
                         tablecode += "<td>" & vbNewLine & "</td>" & vbNewLine
                     Next
                     tablecode += "</tr>" & vbNewLine & vbNewLine
