@@ -23,10 +23,9 @@ Public Class FTPSiteManager
         Next
 
         ' Each subdirectory of MainForm.FTPDirPath becomes one panel. Panels are 17 pixels
-        ' narrower than the list when more than six directories exist under MainForm.MainDirPath,
-        ' otherwise 2.
+        ' narrower than the list when there are more than six FTP sites, otherwise 2.
         For Each b As String In IO.Directory.GetDirectories(MainForm.FTPDirPath)
-            If Directory.GetDirectories(MainForm.MainDirPath).Length > 6 Then
+            If Directory.GetDirectories(MainForm.FTPDirPath).Length > 6 Then
                 Dim Val As New FTPPanel(b)
                 Val.Width = FlowLayoutPanel1.Width - 17
                 Dim AddToPanel As FTPPanel = Val

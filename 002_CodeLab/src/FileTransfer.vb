@@ -25,14 +25,15 @@ Public Class FileTransfer
         consolelb.SelectedIndex = consolelb.Items.Count - 1
     End Sub
     ''' <summary>
-    ''' Both sides are listed first. If the server root has an entry found by the name public_html,
-    ''' the dialog opens it, since ListView.FindItemWithText matches on the start of the text.
+    ''' Both sides are listed first, the server on its saved port. If the server root has an entry
+    ''' found by the name public_html, the dialog opens it, since ListView.FindItemWithText
+    ''' matches on the start of the text.
     ''' </summary>
     Private Sub FileTransfer_Shown(sender As Object, e As System.EventArgs) Handles Me.Shown
         GetLocalFilesFolders(MainForm.MainDirPath)
-        GetFTPItems(myftp.host)
+        GetFTPItems(myftp.host & ":" & myftp.port)
         If Not ftpfiles.FindItemWithText("public_html") Is Nothing Then
-            GetFTPItems(myftp.host + "/public_html")
+            GetFTPItems(myftp.host & ":" & myftp.port + "/public_html")
         End If
     End Sub
 
@@ -255,7 +256,7 @@ Public Class FileTransfer
 
         Dim selectedFile As String = ""
         Try
-            If Not ftpfiles.Items.ContainsKey(localfileview.SelectedItems.Item(0).Text) Then
+            If Not ftpfiles.Items.Cast(Of ListViewItem).Any(Function(i) i.Text = localfileview.SelectedItems.Item(0).Text) Then
                 selectedFile = lastfiledir & "\" & localfileview.SelectedItems.Item(0).Text
             Else
                 MsgBox("There is already a file named " & localfileview.SelectedItems.Item(0).Text)
