@@ -12,6 +12,11 @@ Public MustInherit Class CodeLabTest
     Protected ReadOnly dialogs As New Dialogs
     Protected ReadOnly name As String = "Site" & Guid.NewGuid().ToString("N").Substring(0, 8)
 
+    Public Sub New()
+        ' The update check at start finds no site: nothing leaves this machine.
+        Net.WebRequest.DefaultWebProxy = New Net.WebProxy("127.0.0.1", 9)
+    End Sub
+
     ''' <summary>Shows the main window with this command line.</summary>
     Protected Sub Start(ParamArray args As String())
         GetType(Microsoft.VisualBasic.ApplicationServices.ConsoleApplicationBase).GetProperty("InternalCommandLine", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(CodeLab.My.MyProject.Application, New ReadOnlyCollection(Of String)(args))
