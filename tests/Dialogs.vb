@@ -111,8 +111,20 @@ Public NotInheritable Class Dialogs
 
     ''' <summary>Clicks a control that is no button, such as a picture.</summary>
     Public Shared Sub ClickOn(c As Control)
-        GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
+        Raise(c, "OnClick", EventArgs.Empty)
     End Sub
+
+    ''' <summary>Raises one of a control's events, such as OnDoubleClick, as the user's action does.</summary>
+    Public Shared Sub Raise(c As Control, handler As String, e As EventArgs)
+        GetType(Control).GetMethod(handler, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {e})
+    End Sub
+
+    ''' <summary>Types one key into a box; true when the box took it.</summary>
+    Public Shared Function Press(box As Control, key As Char) As Boolean
+        Dim e As New KeyPressEventArgs(key)
+        Raise(box, "OnKeyPress", e)
+        Return Not e.Handled
+    End Function
 
     Public Shared Function FindButton(f As Control, text As String) As Button
         Return All(Of Button)(f).First(Function(b) b.Text.Replace("&", "") = text)

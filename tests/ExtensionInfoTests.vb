@@ -51,11 +51,7 @@ Public Class ExtensionInfoTests
     Public Sub TheSizeBoxesTakeDigitsOnly()
         Dim typed As New List(Of Boolean)
         EditInfo("Popup", Sub(ei)
-                              For Each key As Char In "7x"
-                                  Dim press As New KeyPressEventArgs(key)
-                                  GetType(Control).GetMethod("OnKeyPress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(ei.WaterMarkTextBox3, {press})
-                                  typed.Add(Not press.Handled)
-                              Next
+                              typed.AddRange("7x".Select(Function(key) Dialogs.Press(ei.WaterMarkTextBox3, key)))
                           End Sub)
         Assert.Equal({True, False}, typed)
     End Sub

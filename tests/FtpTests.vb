@@ -115,7 +115,7 @@ Public Class FtpTests
                                Dim ft As FileTransfer = DirectCast(f, FileTransfer)
                                listed = Names(ft)
                                ft.ftpfiles.Items.Cast(Of ListViewItem).Single(Function(i) i.Text = "sub").Selected = True
-                               Raise(ft.ftpfiles, "OnDoubleClick")
+                               Dialogs.Raise(ft.ftpfiles, "OnDoubleClick", EventArgs.Empty)
                                browsed = {ft.ftploc.Text}
                                Dialogs.ClickOn(ft.ftpup)
                                ft.GetLocalFilesFolders(MainForm.MainDirPath & "\" & name)
@@ -158,8 +158,4 @@ Public Class FtpTests
     Private Shared Function Names(ft As FileTransfer) As String()
         Return ft.ftpfiles.Items.Cast(Of ListViewItem).Select(Function(i) i.Text).OrderBy(Function(n) n).ToArray()
     End Function
-
-    Private Shared Sub Raise(c As Control, handler As String)
-        GetType(Control).GetMethod(handler, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
-    End Sub
 End Class

@@ -117,11 +117,7 @@ Public Class InsertElementTests
     Public Sub SizeBoxesTakeDigitsOnly()
         Dim typed As New List(Of Boolean)
         Insert(Sub(ie)
-                   For Each key As Char In "4a"
-                       Dim press As New KeyPressEventArgs(key)
-                       GetType(Control).GetMethod("OnKeyPress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(ie.imgwidth, {press})
-                       typed.Add(Not press.Handled)
-                   Next
+                   typed.AddRange("4a".Select(Function(key) Dialogs.Press(ie.imgwidth, key)))
                End Sub)
         Assert.Equal({True, False}, typed)
     End Sub
