@@ -53,18 +53,20 @@ Public Class AppCreatorTests
     End Sub
 
     <Fact>
-    Public Sub OpenAPreviousAppFillsNameUrlAndPicture()
+    Public Sub OpenAPreviousAppFillsNameUrlAndPictureAndSavesItAgain()
         Dim folder As String = Directory.CreateDirectory(IO.Path.Combine(apps, name)).FullName
         File.WriteAllText(IO.Path.Combine(folder, "info.txt"), "http://previous.example/")
         File.Copy(SavedPicture(Color.Blue), IO.Path.Combine(folder, "image.png"))
         dialogs.ChooseFolder(folder)
         form.ExButton3.PerformClick()
 
-        Assert.EndsWith(name, form.TextBox1.Text)
+        Assert.Equal(name, form.TextBox1.Text)
         Assert.Equal("http://previous.example/", form.TextBox2.Text)
         Assert.Equal(Color.Blue.ToArgb(), DirectCast(form.PictureBox1.Image, Bitmap).GetPixel(3, 3).ToArgb())
         ' The picture is held in memory, so saving the app writes over the file it came from.
-        File.Delete(IO.Path.Combine(folder, "image.png"))
+        dialogs.ChooseFolder(folder)
+        form.ExButton2.PerformClick()
+        Assert.True(File.Exists(IO.Path.Combine(folder, name & ".zip")))
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose

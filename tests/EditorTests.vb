@@ -25,10 +25,15 @@ Public Class EditorTests
     End Sub
 
     <Fact>
-    Public Sub AnExtensionHidesItsInfoFile()
-        dialogs.Type(name).Click("Popup")
-        main.MelvaTraExtensionToolStripMenuItem.PerformClick()
-        Assert.Equal({"main.css", "options.html", "popup.html"}, Listed())
+    Public Sub AnExtensionOpenedFromItsFileHidesItsInfoFileAndShowsItsPopup()
+        Directory.CreateDirectory(Site)
+        For Each f As String In {"popup.html", "main.css", name & ".abext", name & ".wbs"}
+            File.WriteAllText(Site & "/" & f, f)
+        Next
+        File.WriteAllLines(Site & "/info.txt", {name, "", "image.png", "popup", "300,300"})
+        Start(Site & "/" & name & ".wbs")
+        Assert.Equal({"main.css", "popup.html"}, Listed())
+        Assert.Equal("popup.html", Editor.htmltb.Text)
     End Sub
 
     <Fact>

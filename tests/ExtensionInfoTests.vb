@@ -30,8 +30,7 @@ Public Class ExtensionInfoTests
                               ei.WaterMarkTextBox3.Text = "400"
                           End Sub)
         Assert.Equal(name & "|My Description goes here!|300|300", loaded)
-        Assert.Equal({name, "Shows the weather", "popup", "400,300"}, Info().Where(Function(l, i) i <> 2))
-        Assert.EndsWith("image.png", Info()(2))
+        Assert.Equal({name, "Shows the weather", "image.png", "popup", "400,300"}, Info())
     End Sub
 
     <Fact>

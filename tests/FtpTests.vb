@@ -9,7 +9,7 @@ Public Class FtpTests
     End Function
 
     Private Function PanelOf(manager As FTPSiteManager) As FTPPanel
-        Return manager.FlowLayoutPanel1.Controls.OfType(Of FTPPanel).Single(Function(p) p.myname.EndsWith(name))
+        Return manager.FlowLayoutPanel1.Controls.OfType(Of FTPPanel).Single(Function(p) p.myname = name)
     End Function
 
     Private ReadOnly Property Info As String
@@ -78,7 +78,7 @@ Public Class FtpTests
         dialogs.Click("Yes")
         PanelOf(m).ExButton1.PerformClick()
         Assert.False(File.Exists(Info))
-        Assert.Empty(m.FlowLayoutPanel1.Controls.OfType(Of FTPPanel).Where(Function(p) p.myname.EndsWith(name)))
+        Assert.Empty(m.FlowLayoutPanel1.Controls.OfType(Of FTPPanel).Where(Function(p) p.myname = name))
     End Sub
 
     <Fact>
@@ -110,7 +110,7 @@ Public Class FtpTests
             Dim m As FTPSiteManager = Manager()
             FillSite("127.0.0.1", server.Port.ToString())
             m.ExButton2.PerformClick()
-            Dim listed, browsed, console As String(), uploaded As String = Nothing, uploadedTwice As String = Nothing
+            Dim listed, browsed, console As String(), uploaded As String = Nothing, uploadedTwice As String = Nothing, upShown As Boolean
             dialogs.Answer(Sub(f)
                                Dim ft As FileTransfer = DirectCast(f, FileTransfer)
                                listed = Names(ft)
@@ -118,7 +118,9 @@ Public Class FtpTests
                                Dialogs.Raise(ft.ftpfiles, "OnDoubleClick", EventArgs.Empty)
                                browsed = {ft.ftploc.Text}
                                Dialogs.ClickOn(ft.ftpup)
-                               ft.GetLocalFilesFolders(MainForm.MainDirPath & "\" & name)
+                               upShown = ft.fileup.Visible
+                               ft.localfileview.Items.Cast(Of ListViewItem).Single(Function(i) i.Text = name).Selected = True
+                               Dialogs.Raise(ft.localfileview, "OnDoubleClick", EventArgs.Empty)
                                ft.localfileview.Items.Cast(Of ListViewItem).Single(Function(i) i.Text = "upload.txt").Selected = True
                                ft.ExButton2.PerformClick()
                                uploaded = File.ReadAllText(server.Root & "/public_html/upload.txt")
@@ -142,6 +144,7 @@ Public Class FtpTests
 
             Assert.Equal({"index.html", "sub"}, listed)
             Assert.EndsWith("public_html/sub", browsed(0))
+            Assert.True(upShown)
             Assert.Equal("local", uploaded)
             Assert.Equal("There is already a file named upload.txt", uploadedTwice)
             Assert.Equal("<p>remote</p>", File.ReadAllText(download))

@@ -48,7 +48,7 @@ Public Class InsertElementTests
                    ie.TabControl1.SelectedIndex = 2
                    ie.uselocalimg.Checked = True
                End Sub, "logo.png")
-        Assert.Matches("^<img src="".*logo\.png"" width=""200"" height=""200""  />$", Clipboard.GetText())
+        Assert.Equal("<img src=""logo.png"" width=""200"" height=""200""  />", Clipboard.GetText())
     End Sub
 
     <Fact>

@@ -9,11 +9,12 @@ Public Class ManagerTests
     End Function
 
     Private Function PanelOf(manager As Website_Manager) As WebsitePanel
-        Return manager.FlowLayoutPanel1.Controls.OfType(Of WebsitePanel).Single(Function(p) p.myname.EndsWith(name))
+        Return manager.FlowLayoutPanel1.Controls.OfType(Of WebsitePanel).Single(Function(p) p.myname = name)
     End Function
 
     Private Sub MakeSite()
         Directory.CreateDirectory(Site)
+        File.WriteAllText(Site & "/about.html", "<p>about</p>")
         File.WriteAllText(Site & "/index.html", "<p>home</p>")
         File.WriteAllText(Site & "/" & name & ".wbs", "")
     End Sub
@@ -34,7 +35,7 @@ Public Class ManagerTests
         dialogs.Click(answer)
         PanelOf(m).ExButton1.PerformClick()
         Assert.Equal(kept, Directory.Exists(Site))
-        Assert.Equal(kept, m.FlowLayoutPanel1.Controls.OfType(Of WebsitePanel).Any(Function(p) p.myname.EndsWith(name)))
+        Assert.Equal(kept, m.FlowLayoutPanel1.Controls.OfType(Of WebsitePanel).Any(Function(p) p.myname = name))
         Assert.StartsWith("Do you really want to delete the website", dialogs.Messages.Single())
     End Sub
 

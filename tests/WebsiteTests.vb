@@ -12,13 +12,16 @@ Public Class WebsiteTests
     End Sub
 
     <Fact>
-    Public Sub AWebsiteFileOnTheCommandLineOpensThatWebsite()
+    Public Sub AWebsiteFileOnTheCommandLineOpensThatWebsiteAtItsIndexPage()
         Directory.CreateDirectory(Site)
+        File.WriteAllText(Site & "/about.html", "<p>about</p>")
         File.WriteAllText(Site & "/index.html", "<p>home</p>")
         File.WriteAllText(Site & "/" & name & ".wbs", "")
         Start(Site & "/" & name & ".wbs")
         Assert.Equal(Site, Editor.dirpath.Replace("\", "/"))
+        Assert.Equal("index.html", Editor.TreeView1.SelectedNode.Text)
         Assert.Equal("<p>home</p>", Editor.htmltb.Text)
+        Assert.Equal(name, main.mytab.SelectedTab.Text)
     End Sub
 
     <Fact>

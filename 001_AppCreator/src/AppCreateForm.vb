@@ -67,7 +67,7 @@ Public Class AppCreateForm
         If o.ShowDialog <> Windows.Forms.DialogResult.Cancel Then
             ' The folder's own name becomes the app name, because each app is stored in a folder
             ' named after it. For example, "...\My MelvaTra Apps\Tickets" gives "Tickets".
-            TextBox1.Text = o.SelectedPath.Substring(o.SelectedPath.LastIndexOf("\") + 1)
+            TextBox1.Text = o.SelectedPath.Substring(o.SelectedPath.LastIndexOfAny({"\"c, "/"c}) + 1)
             If IO.File.Exists(o.SelectedPath & "\info.txt") Then
                 TextBox2.Text = IO.File.ReadAllText(o.SelectedPath & "\info.txt")
             End If

@@ -53,7 +53,7 @@ Public Class ExtensionInfo
            Or IO.Directory.GetFiles(dirpath)(i).EndsWith(".bmp") Then
                 ' Stripping mydirpath rather than dirpath keeps subfolder names, e.g.
                 ' "icons\a.png".
-                ComboBox1.Items.Add(IO.Directory.GetFiles(dirpath)(i).Replace(mydirpath & "\", ""))
+                ComboBox1.Items.Add(IO.Directory.GetFiles(dirpath)(i).Replace(mydirpath & "\", "").Replace(mydirpath & "/", ""))
             End If
         Next
         For i As Integer = 0 To IO.Directory.GetDirectories(dirpath).Length - 1

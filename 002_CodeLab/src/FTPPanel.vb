@@ -9,7 +9,7 @@ Public Class FTPPanel
 
         ' Add any initialization after the InitializeComponent() call.
         mypath = path
-        myname = mypath.Substring(mypath.LastIndexOf("\") + 1)
+        myname = mypath.Substring(mypath.LastIndexOfAny({"\"c, "/"c}) + 1)
         myfont = New Font("open sans", 13)
     End Sub
     Private Sub WebsitePanel_Paint(sender As System.Object, e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint

@@ -81,12 +81,12 @@ Public Class FileTransfer
         Next
         ' Folders go after the files and always use the folder icon.
         For o = 0 To Directory.GetDirectories(dir).Length - 1
-            localfileview.Items.Add(Directory.GetDirectories(dir)(o).Substring(Directory.GetDirectories(dir)(o).LastIndexOf("\") + 1), "folder.png")
+            localfileview.Items.Add(Directory.GetDirectories(dir)(o).Substring(Directory.GetDirectories(dir)(o).LastIndexOfAny({"\"c, "/"c}) + 1), "folder.png")
         Next
         lastfiledir = dir
-        ' This drops the last path segment and hides the up arrow once no "\" remains.
+        ' This drops the last path segment and hides the up arrow once no "\" or "/" remains.
         ' "C:\Sites\a" leaves "C:\Sites", so the arrow shows. "C:\Sites" leaves "C:", so it hides.
-        If Not dir.Replace(dir.Substring(dir.LastIndexOf("\")), "").Contains("\") Then
+        If dir.Replace(dir.Substring(dir.LastIndexOfAny({"\"c, "/"c})), "").IndexOfAny({"\"c, "/"c}) < 0 Then
             fileup.Visible = False
         Else
             fileup.Visible = True
@@ -332,12 +332,12 @@ Public Class FileTransfer
     End Sub
 
     ''' <summary>
-    ''' This goes to the parent by cutting at the last "\". An exception is ignored and leaves the
+    ''' This goes to the parent by cutting at the last "\" or "/". An exception is ignored and leaves the
     ''' view unchanged.
     ''' </summary>
     Private Sub fileup_Click(sender As System.Object, e As System.EventArgs) Handles fileup.Click
         Try
-            GetLocalFilesFolders(lastfiledir.Substring(0, lastfiledir.LastIndexOf("\")))
+            GetLocalFilesFolders(lastfiledir.Substring(0, lastfiledir.LastIndexOfAny({"\"c, "/"c})))
         Catch ex As Exception
         End Try
     End Sub

@@ -47,10 +47,10 @@ Public Class InsertElement
         For i = 0 To System.IO.Directory.GetFiles(dirpath).Length - 1
             If System.IO.Directory.GetFiles(dirpath)(i).EndsWith(".png") Or System.IO.Directory.GetFiles(dirpath)(i).EndsWith(".jpg") Or System.IO.Directory.GetFiles(dirpath)(i).EndsWith(".jpeg") Or System.IO.Directory.GetFiles(dirpath)(i).EndsWith(".gif") Or System.IO.Directory.GetFiles(dirpath)(i).EndsWith(".bmp") Then
 
-                ' Removing the root folder plus a backslash leaves a path relative to mydirpath,
+                ' Removing the root folder plus a "\" or "/" leaves a path relative to mydirpath,
                 ' so an image in a subfolder is listed as "sub\pic.png". Only lowercase extensions
                 ' match.
-                imgimages.Items.Add(System.IO.Directory.GetFiles(dirpath)(i).Replace(mydirpath & "\", ""))
+                imgimages.Items.Add(System.IO.Directory.GetFiles(dirpath)(i).Replace(mydirpath & "\", "").Replace(mydirpath & "/", ""))
             End If
         Next
 

@@ -29,7 +29,7 @@ Public Class WebsiteEditor
                     If Not filename.EndsWith(".abext") Then
                         If CheckBox1.Checked Then
                             Dim tn As New CustomNode(CustomNode.NodeType.File, Me, filename)
-                            tn.Text = filename.Substring(filename.LastIndexOf("\") + 1)
+                            tn.Text = filename.Substring(filename.LastIndexOfAny({"\"c, "/"c}) + 1)
                             TreeView1.Nodes(0).Nodes.Add(tn)
                             If selectfirst Then TreeView1.SelectedNode = TreeView1.Nodes(0).Nodes(0)
                             TreeView1.ExpandAll()
@@ -40,17 +40,17 @@ Public Class WebsiteEditor
                                 ' A file named after the project folder with ".abext" marks an
                                 ' extension project, e.g. dirpath "C:\Sites\demo" checks
                                 ' "C:\Sites\demo\demo.abext"; only then is info.txt hidden.
-                                If File.Exists(dirpath + "\" + dirpath.Substring(dirpath.LastIndexOf("\") + 1) + ".abext") Then
+                                If File.Exists(dirpath + "\" + dirpath.Substring(dirpath.LastIndexOfAny({"\"c, "/"c}) + 1) + ".abext") Then
                                     If Not filename.EndsWith("info.txt") Then
                                         Dim tn As New CustomNode(CustomNode.NodeType.File, Me, filename)
-                                        tn.Text = filename.Substring(filename.LastIndexOf("\") + 1)
+                                        tn.Text = filename.Substring(filename.LastIndexOfAny({"\"c, "/"c}) + 1)
                                         TreeView1.Nodes(0).Nodes.Add(tn)
                                         If selectfirst Then TreeView1.SelectedNode = TreeView1.Nodes(0).Nodes(0)
                                         TreeView1.ExpandAll()
                                     End If
                                 Else
                                     Dim tn As New CustomNode(CustomNode.NodeType.File, Me, filename)
-                                    tn.Text = filename.Substring(filename.LastIndexOf("\") + 1)
+                                    tn.Text = filename.Substring(filename.LastIndexOfAny({"\"c, "/"c}) + 1)
                                     TreeView1.Nodes(0).Nodes.Add(tn)
                                     If selectfirst Then TreeView1.SelectedNode = TreeView1.Nodes(0).Nodes(0)
                                     TreeView1.ExpandAll()
@@ -67,12 +67,12 @@ Public Class WebsiteEditor
     Public Sub GetAllFolders(path As String, parentnode As TreeNode)
         For Each folder As String In Directory.GetDirectories(path)
             Dim tn As New CustomNode(CustomNode.NodeType.Folder, Me, folder)
-            tn.Text = folder.Substring(folder.LastIndexOf("\") + 1)
+            tn.Text = folder.Substring(folder.LastIndexOfAny({"\"c, "/"c}) + 1)
             parentnode.Nodes.Add(tn)
             ' Files inside subfolders are listed with no filter, unlike the root.
             For Each filename As String In Directory.GetFiles(folder)
                 Dim newtn As New CustomNode(CustomNode.NodeType.File, Me, filename)
-                newtn.Text = filename.Substring(filename.LastIndexOf("\") + 1)
+                newtn.Text = filename.Substring(filename.LastIndexOfAny({"\"c, "/"c}) + 1)
                 tn.Nodes.Add(newtn)
             Next
             GetAllFolders(folder, tn)
@@ -221,7 +221,7 @@ Public Class WebsiteEditor
         If Not String.IsNullOrWhiteSpace(dirpath) Then
             ' The tab is titled with the last path segment. Parent must be a TabPage or the cast
             ' throws.
-            DirectCast(Me.Parent, TabPage).Text = dirpath.Substring(dirpath.LastIndexOf("\") + 1)
+            DirectCast(Me.Parent, TabPage).Text = dirpath.Substring(dirpath.LastIndexOfAny({"\"c, "/"c}) + 1)
         End If
     End Sub
 
@@ -246,7 +246,7 @@ Public Class WebsiteEditor
             For Each filepath As String In ofd.FileNames
                 ' The user gives a name without an extension, and the source file's extension is
                 ' kept, e.g. "logo.png" named "banner" becomes dirpath\banner.png.
-                Dim name As String = InputBox("What do you want to name this file (" & filepath & ")? (Do NOT include the file extension (.html, .png, etc.))!", filepath.Substring(filepath.LastIndexOf("\") + 1))
+                Dim name As String = InputBox("What do you want to name this file (" & filepath & ")? (Do NOT include the file extension (.html, .png, etc.))!", filepath.Substring(filepath.LastIndexOfAny({"\"c, "/"c}) + 1))
                 Dim ext As String = Path.GetExtension(filepath)
                 If Not String.IsNullOrWhiteSpace(name) Then
                     Try

@@ -11,7 +11,7 @@ Public Class WebsitePanel
     Sub New(ByVal path As String)
         InitializeComponent()
         mypath = path
-        myname = mypath.Substring(mypath.LastIndexOf("\") + 1)
+        myname = mypath.Substring(mypath.LastIndexOfAny({"\"c, "/"c}) + 1)
         myfont = New Font("open sans", 13)
     End Sub
 
