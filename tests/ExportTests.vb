@@ -21,6 +21,16 @@ Public Class ExportTests
                      main.MyNotifications.Select(Function(n) n.Label1.Text))
     End Sub
 
+    <Fact>
+    Public Sub WithoutMelvaTraTheExportStopsAfterItsMessage()
+        Dim config As String = Path.GetDirectoryName(extensions)
+        If Directory.Exists(config) Then Directory.Delete(config, True)
+        NewExtension()
+        main.ToMelvaTraToolStripMenuItem.PerformClick()
+        Assert.Equal({"MelvaTra is not installed!"}, dialogs.Messages)
+        Assert.Empty(main.MyNotifications)
+    End Sub
+
     <Theory>
     <InlineData("Yes", False)>
     <InlineData("No", True)>

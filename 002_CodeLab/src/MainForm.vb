@@ -519,6 +519,7 @@ Namer:  name = InputBox("What do you want to name your extension?", "CodeLab", "
     Private Sub ExportExtensionToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles ToMelvaTraToolStripMenuItem.Click
         If Not Directory.Exists(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile) & "\AppData\Local\MelvaTra_Config") Then
             MsgBox("MelvaTra is not installed!")
+            Exit Sub
         End If
         Try
             If Directory.Exists(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile) & "\AppData\Local\MelvaTra_Config" & "\extensions\" & File.ReadAllLines(SelectedWebsiteTab.dirpath & "\info.txt")(0)) Then
