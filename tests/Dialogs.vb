@@ -17,7 +17,8 @@ Public NotInheritable Class Dialogs
 
     Private ReadOnly answers As New List(Of Reply)
     Private ReadOnly seen As New Dictionary(Of Form, Date)
-    Private ReadOnly answered As New HashSet(Of Form)
+    ' The windows answered so far, message boxes among them.
+    Public ReadOnly Answered As New HashSet(Of Form)
     Private WithEvents timer As New Timer With {.Interval = 30}
     Public ReadOnly Messages As New List(Of String)
 
@@ -83,13 +84,13 @@ Public NotInheritable Class Dialogs
             If Not seen.ContainsKey(f) Then seen(f) = Date.Now
             Dim age As TimeSpan = Date.Now - seen(f)
             If age < TimeSpan.FromMilliseconds(150) Then Return
-            If answered.Contains(f) Then Continue For
+            If Answered.Contains(f) Then Continue For
             Dim reply As Reply = answers.FirstOrDefault(Function(r) r.Fits(f))
             If reply IsNot Nothing Then
                 If MessageText(f) IsNot Nothing Then Messages.Add(MessageText(f))
                 ' The answer runs after this tick, so that a window it opens is answered in turn.
                 answers.Remove(reply)
-                answered.Add(f)
+                Answered.Add(f)
                 f.BeginInvoke(Sub()
                                   Try
                                       reply.Act(f)

@@ -17,6 +17,7 @@ Public Class EditorTests
         File.WriteAllText(Site & "/notes.md", "")
         Directory.CreateDirectory(Site & "/sub")
         File.WriteAllText(Site & "/sub/inner.md", "")
+        Assert.InRange(Editor.PictureBox2.Right, 0, Editor.SplitContainer1.Panel1.Width)
         Dialogs.ClickOn(Editor.PictureBox2)
         Assert.Equal({"index.html", "main.css", "script.js", "sub"}, Listed())
         Assert.Equal("inner.md", Path.GetFileName(NodeOf("sub").Nodes.Cast(Of CustomNode).Single().myfullpath))
@@ -57,12 +58,31 @@ Public Class EditorTests
         Assert.True(main.splashmain.Visible)
     End Sub
 
+    ''' <summary>Two new websites, the second of the test's name with "b" after it.</summary>
+    Private Function TwoWebsites() As WebsiteEditor
+        Dim first As WebsiteEditor = NewWebsite()
+        dialogs.Type(name & "b")
+        main.BlankProjectToolStripMenuItem.PerformClick()
+        Return first
+    End Function
+
+    <Fact>
+    Public Sub ClosingOneOfTwoWebsitesKeepsTheOtherWorking()
+        Dim first As WebsiteEditor = TwoWebsites()
+        main.ActiveControl = Editor.ExButton2
+        Editor.ExButton2.PerformClick()
+        Assert.Same(first, Editor)
+        Editor.htmltb.Text = "<p>kept</p>"
+        Assert.Equal("<p>kept</p>", File.ReadAllText(Site & "/index.html"))
+    End Sub
+
     <Fact>
     Public Sub AWebsiteDeletedOutsideClosesItsTabWithANotice()
-        NewWebsite()
-        Directory.Delete(Site, True)
+        Dim first As WebsiteEditor = TwoWebsites()
+        Directory.Delete(Site & "b", True)
+        main.ActiveControl = Editor.htmltb
         Editor.htmltb.Text = "lost"
-        Assert.Equal(0, main.mytab.TabCount)
+        Assert.Same(first, Editor)
         Assert.StartsWith("This website has been deleted outside of CodeLab", Notice)
     End Sub
 
@@ -94,6 +114,7 @@ Public Class EditorTests
                        End Sub)
         Editor.ExButton1.PerformClick()
         Assert.Equal({message}, dialogs.Messages)
+        Assert.True(dialogs.Answered.OfType(Of AddFile).Single().IsDisposed)
         Assert.Equal(MainForm.DefaultHTML, IO.File.ReadAllText(Site & "/index.html"))
     End Sub
 

@@ -66,6 +66,10 @@ Public Class FtpTests
                            If f.Visible Then f.Close()
                        End Sub)
         PanelOf(m).ExButton3.PerformClick()
+        ' Each closed dialog is disposed, so a collection cannot end the program.
+        GC.Collect()
+        GC.WaitForPendingFinalizers()
+        Assert.Equal(2, dialogs.Answered.OfType(Of FTPCreateDialog).Count(Function(d) d.IsDisposed))
         Assert.Equal(host, File.ReadAllLines(Info)(1))
         Assert.Equal("Information for this FTP site already exists and will be overwritten! Proceed?", dialogs.Messages.Single())
     End Sub
@@ -110,10 +114,11 @@ Public Class FtpTests
             Dim m As FTPSiteManager = Manager()
             FillSite("127.0.0.1", server.Port.ToString())
             m.ExButton2.PerformClick()
-            Dim listed, browsed, console As String(), uploaded As String = Nothing, uploadedTwice As String = Nothing, upShown As Boolean
+            Dim listed, browsed, console As String(), uploaded As String = Nothing, uploadedTwice As String = Nothing, upShown, laidOut As Boolean
             dialogs.Answer(Sub(f)
                                Dim ft As FileTransfer = DirectCast(f, FileTransfer)
                                listed = Names(ft)
+                               laidOut = ft.ftppanel.Right = ft.ClientSize.Width
                                ft.ftpfiles.Items.Cast(Of ListViewItem).Single(Function(i) i.Text = "sub").Selected = True
                                Dialogs.Raise(ft.ftpfiles, "OnDoubleClick", EventArgs.Empty)
                                browsed = {ft.ftploc.Text}
@@ -142,6 +147,8 @@ Public Class FtpTests
                            End Sub, Function(f) TypeOf f Is FileTransfer AndAlso DirectCast(f, FileTransfer).ftploc.Text.EndsWith("public_html"))
             PanelOf(m).ExButton2.PerformClick()
 
+            Assert.True(laidOut)
+            Assert.True(dialogs.Answered.OfType(Of FileTransfer).Single().IsDisposed)
             Assert.Equal({"index.html", "sub"}, listed)
             Assert.EndsWith("public_html/sub", browsed(0))
             Assert.True(upShown)

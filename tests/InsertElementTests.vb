@@ -110,6 +110,7 @@ Public Class InsertElementTests
                    If lack = "size" Then ie.vidurl.Text = "abc123" : ie.vidheight.Text = ""
                End Sub)
         Assert.Equal({message}, dialogs.Messages)
+        Assert.True(dialogs.Answered.OfType(Of InsertElement).Single().IsDisposed)
         Assert.Equal("before", Clipboard.GetText())
     End Sub
 

@@ -22,7 +22,9 @@ Public Class ManagerTests
     <Fact>
     Public Sub TheManagerListsTheWebsitesAndOpensOne()
         MakeSite()
-        PanelOf(Manager()).ExButton2.PerformClick()
+        Dim m As Website_Manager = Manager()
+        Assert.InRange(PanelOf(m).Width, m.FlowLayoutPanel1.Width \ 2, m.FlowLayoutPanel1.Width)
+        PanelOf(m).ExButton2.PerformClick()
         Assert.Equal("<p>home</p>", Editor.htmltb.Text)
     End Sub
 

@@ -34,6 +34,7 @@ Public Class FTPPanel
         End With
         Dim frm As New FileTransfer(f)
         frm.ShowDialog()
+        frm.Dispose()
     End Sub
     Private Sub ExButton1_Click(sender As System.Object, e As System.EventArgs) Handles ExButton1.Click
         Dim b = MsgBox("Do you really want to delete this website (will not delete FTP account, just local login information)?", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "FTP Manager")
@@ -70,5 +71,6 @@ Public Class FTPPanel
 
 
         d.ShowDialog()
+        d.Dispose()
     End Sub
 End Class

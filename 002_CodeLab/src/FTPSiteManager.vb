@@ -49,6 +49,7 @@ Public Class FTPSiteManager
     Private Sub ExButton2_Click(sender As Object, e As EventArgs) Handles ExButton2.Click
         Dim Create As New FTPCreateDialog(Me)
         Create.ShowDialog()
+        Create.Dispose()
     End Sub
 
     Private Sub FlowLayoutPanel1_Paint(sender As Object, e As PaintEventArgs) Handles FlowLayoutPanel1.Paint

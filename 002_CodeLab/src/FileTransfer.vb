@@ -42,7 +42,7 @@ Public Class FileTransfer
     ''' fill the form. For example, 951 / 2 = 475.5 rounds to 476, leaving 475. Each list keeps one
     ''' column, 25 pixels narrower than the list.
     ''' </summary>
-    Private Sub FileTransfer_SizeChanged(sender As Object, e As System.EventArgs) Handles Me.SizeChanged
+    Private Sub FileTransfer_SizeChanged(sender As Object, e As System.EventArgs) Handles Me.SizeChanged, Me.Load
         localpanel.Width = Me.ClientSize.Width / 2
         ftppanel.Width = Me.ClientSize.Width - localpanel.Width
         ftpfiles.Columns(0).Width = ftpfiles.Width - 25

@@ -124,6 +124,8 @@ Namer:  name = InputBox("What do you want to name your extension?", "CodeLab", "
 
     End Sub
     Public Sub RemoveTab(ByVal tp As TabPage)
+        ' Focus leaves the page first, so that removing it moves no focus through the tabs.
+        ActiveControl = mytab
         mytab.TabPages.Remove(tp)
         ResizeTabs()
     End Sub
@@ -156,7 +158,7 @@ Namer:  name = InputBox("What do you want to name your extension?", "CodeLab", "
         ContextMenuStrip1.Show(Me.PointToScreen(New Point(ntbutton.Location.X, ntbutton.Height + ntbutton.Location.Y)))
     End Sub
 
-    Private Sub mytab_ControlAdded(sender As System.Object, e As System.Windows.Forms.ControlEventArgs) Handles mytab.ControlAdded, mytab.ControlRemoved
+    Private Sub mytab_ControlAdded(sender As System.Object, e As System.Windows.Forms.ControlEventArgs) Handles mytab.ControlAdded
         ResizeTabs()
     End Sub
 
@@ -513,6 +515,7 @@ Namer:  name = InputBox("What do you want to name your extension?", "CodeLab", "
         With New InsertElement(SelectedWebsiteTab.dirpath)
             .ShowDialog()
             .BringToFront()
+            .Dispose()
         End With
     End Sub
 
@@ -660,6 +663,7 @@ Namer:  name = InputBox("What do you want to name your extension?", "CodeLab", "
         End If
         Dim update As New DLoadUpdate
         update.ShowDialog()
+        update.Dispose()
     End Sub
 
     Private Sub FTPManagerToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles FTPManagerToolStripMenuItem.Click

@@ -196,7 +196,7 @@ Public Class WebsiteEditor
                 ' The project folder or the open file no longer exists, so the tab is closed
                 ' instead of saving.
                 MainForm.NotifyUser("This website has been deleted outside of CodeLab and cannot be saved! You might be able to find it in the Recycle Bin", SystemIcons.Information.ToBitmap(), Nothing, "")
-                myfrm.mytab.TabPages.Remove(mytab)
+                myfrm.RemoveTab(mytab)
             End If
         End If
     End Sub
@@ -215,6 +215,15 @@ Public Class WebsiteEditor
                 chromebrowser.Reload(True)
             End If
         End If
+    End Sub
+
+    ''' <summary>
+    ''' The file panel is fixed, so it grows with the font as the controls on it do: a font 7/6 as
+    ''' wide turns 180 pixels into 210.
+    ''' </summary>
+    Protected Overrides Sub ScaleControl(factor As SizeF, specified As BoundsSpecified)
+        MyBase.ScaleControl(factor, specified)
+        SplitContainer1.SplitterDistance = CInt(SplitContainer1.SplitterDistance * factor.Width)
     End Sub
 
     Private Sub WebsiteEditor_ParentChanged(sender As Object, e As EventArgs) Handles Me.ParentChanged
@@ -287,6 +296,7 @@ Public Class WebsiteEditor
     Public Sub AddFileRoot()
         Dim newfile As New AddFile(dirpath, Me)
         newfile.ShowDialog()
+        newfile.Dispose()
     End Sub
 
     Private Sub ExButton3_Click_2(sender As Object, e As EventArgs) Handles ExButton3.Click

@@ -16,6 +16,7 @@ Partial Class Website_Manager
         Me.FlowLayoutPanel1.Dock = System.Windows.Forms.DockStyle.Fill
         Me.FlowLayoutPanel1.Name = "FlowLayoutPanel1"
         Me.FlowLayoutPanel1.Padding = New System.Windows.Forms.Padding(1)
+        Me.FlowLayoutPanel1.Size = New System.Drawing.Size(538, 297)
         Me.FlowLayoutPanel1.TabIndex = 0
         '
         'Label1
