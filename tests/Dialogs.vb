@@ -17,7 +17,7 @@ Public NotInheritable Class Dialogs
 
     Private ReadOnly answers As New List(Of Reply)
     Private ReadOnly seen As New Dictionary(Of Form, Date)
-    ' The windows answered so far, message boxes among them.
+    ''' <summary>The windows answered so far, message boxes among them.</summary>
     Public ReadOnly Answered As New HashSet(Of Form)
     Private WithEvents timer As New Timer With {.Interval = 30}
     Public ReadOnly Messages As New List(Of String)

@@ -40,7 +40,8 @@ Public Class FileTransfer
     ''' <summary>
     ''' The left pane gets half the width and the right pane gets the rest, so together they always
     ''' fill the form. For example, 951 / 2 = 475.5 rounds to 476, leaving 475. Each list keeps one
-    ''' column, 25 pixels narrower than the list.
+    ''' column, 25 pixels narrower than the list. It runs at Load too, once the form is scaled to its
+    ''' font.
     ''' </summary>
     Private Sub FileTransfer_SizeChanged(sender As Object, e As System.EventArgs) Handles Me.SizeChanged, Me.Load
         localpanel.Width = Me.ClientSize.Width / 2
