@@ -41,6 +41,29 @@ Public Class AppCreatorTests
         Assert.Equal({"App saved succesfully!"}, dialogs.Messages)
     End Sub
 
+    <Fact>
+    Public Sub AJpegPictureIsListedAndCanBeChosen()
+        Dim pictures As String = Directory.CreateDirectory(Environment.GetFolderPath(Environment.SpecialFolder.MyPictures)).FullName
+        Using b As New Bitmap(8, 8)
+            b.Save(IO.Path.Combine(pictures, name & ".jpg"), Imaging.ImageFormat.Jpeg)
+        End Using
+        dialogs.Answer(Sub(f)
+                           Dialogs.All(Of ListView)(f).First().Items.Cast(Of ListViewItem).Single(Function(i) i.Text = name & ".jpg").Selected = True
+                           Dialogs.FindButton(f, "Open").PerformClick()
+                       End Sub)
+        form.ExButton1.PerformClick()
+        Assert.Equal(New Size(8, 8), form.PictureBox1.Image.Size)
+    End Sub
+
+    <Fact>
+    Public Sub AnAppThatCannotBeSavedStopsAtTheMessage()
+        ' A name too long for a folder here, or one with a "?" on Windows.
+        form.TextBox1.Text = New String("x"c, 300)
+        form.TextBox2.Text = "http://example.com/"
+        form.ExButton2.PerformClick()
+        Assert.Equal({"The app could not save!"}, dialogs.Messages)
+    End Sub
+
     <Theory>
     <InlineData("", "http://example.com/", "You can't have an nameless app! Please enter one!")>
     <InlineData("Blank url", " ", "Please enter a URL for this app! (i.e. http://www.google.com)")>

@@ -4,7 +4,7 @@ Public Class AppCreateForm
     Private Sub ExButton1_Click(sender As Object, e As EventArgs) Handles PictureBox1.Click, ExButton1.Click
         Dim o As New OpenFileDialog
         o.Multiselect = False
-        o.Filter = "JPEG |*.jpeg|GIF |*.gif|PNG |*.png|Bitmap |*.bmp"
+        o.Filter = "JPEG |*.jpeg;*.jpg|GIF |*.gif|PNG |*.png|Bitmap |*.bmp"
         o.InitialDirectory = Environment.GetFolderPath(Environment.SpecialFolder.MyPictures)
         If o.ShowDialog() <> Windows.Forms.DialogResult.Cancel Then
             Me.PictureBox1.Image = Functions.ImageFromFile(o.FileName)
@@ -20,16 +20,18 @@ Public Class AppCreateForm
             MsgBox("Please enter a URL for this app! (i.e. http://www.google.com)")
             Return
         End If
-        ' An existing folder with the same app name is reused, and its info.txt is replaced.
-        If Not System.IO.Directory.Exists(Path & "\" & Me.TextBox1.Text) Then
-            System.IO.Directory.CreateDirectory(Path & "\" & Me.TextBox1.Text)
-        End If
+        ' An existing folder with the same app name is reused, and its info.txt is replaced. A
+        ' folder or file that can't be written stops here, with the message.
         Try
+            If Not System.IO.Directory.Exists(Path & "\" & Me.TextBox1.Text) Then
+                System.IO.Directory.CreateDirectory(Path & "\" & Me.TextBox1.Text)
+            End If
             IO.File.WriteAllText(Path & "\" & Me.TextBox1.Text & "\info.txt", Me.TextBox2.Text)
             ' The picture library opens the file itself, so the path takes this system's separator.
             Me.PictureBox1.Image.Save((Path & "\" & Me.TextBox1.Text & "\image.png").Replace("\", IO.Path.DirectorySeparatorChar))
         Catch ex As Exception
             MsgBox("The app could not save!")
+            Return
         End Try
         ' The zip is built from the two files just written, so it holds the same info.txt and
         ' image.png as the saved folder.
@@ -51,7 +53,9 @@ Public Class AppCreateForm
     Private Sub Panel1_Paint(sender As Object, e As PaintEventArgs) Handles Panel1.Paint
         ' Drawing at Height - 2 keeps the 2-pixel line inside the panel. A 72-pixel panel gets the
         ' line at y = 70.
-        e.Graphics.DrawLine(New Pen(Brushes.Silver, 2), 0, Me.Panel1.Height - 2, Me.Width, Me.Panel1.Height - 2)
+        Using p As New Pen(Brushes.Silver, 2)
+            e.Graphics.DrawLine(p, 0, Me.Panel1.Height - 2, Me.Width, Me.Panel1.Height - 2)
+        End Using
     End Sub
 
     Private Sub Form1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
