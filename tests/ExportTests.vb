@@ -73,6 +73,7 @@ Public Class ExportTests
 
     <Theory>
     <InlineData("me@gmail.com", "", "You must fill in all the boxes!")>
+    <InlineData("me.gmail.com", "secret", "Invalid email address. Please enter one with an address of Gmail, Yahoo, Hotmail/Live/Outlook.com, Comcast, or Charter.")>
     <InlineData("me@aol.com", "secret", "Sorry! AOL is giving us errors. Please try an account supported by Gmail, Yahoo, Hotmail/Live/Outlook.com, Comcast, or Charter.")>
     Public Sub TheWebStoreLoginRulesStopBeforeAnyMail(user As String, password As String, message As String)
         Login(user, password)

@@ -19,10 +19,10 @@ Public Class FtpTests
     End Property
 
     ''' <summary>Fills the FTP site dialog and clicks OK; a refused one is closed then.</summary>
-    Private Sub FillSite(host As String, Optional port As String = Nothing)
+    Private Sub FillSite(host As String, Optional port As String = Nothing, Optional site As String = Nothing)
         dialogs.Answer(Sub(f)
                            Dim d As FTPCreateDialog = DirectCast(f, FTPCreateDialog)
-                           d.nametxt.Text = name
+                           d.nametxt.Text = If(site, name)
                            d.host.Text = host
                            d.uname.Text = "tester"
                            d.pass.Text = "secret"
@@ -48,6 +48,14 @@ Public Class FtpTests
         Manager().ExButton2.PerformClick()
         Assert.Equal({"You cannot leave anything blank!"}, dialogs.Messages)
         Assert.False(File.Exists(Info))
+    End Sub
+
+    <Fact>
+    Public Sub ASiteThatCannotBeSavedShowsTheError()
+        ' A name too long for a folder here, or one with a "?" on Windows.
+        FillSite("127.0.0.1", site:=New String("x"c, 300))
+        Manager().ExButton2.PerformClick()
+        Assert.StartsWith("FTP Site creation failed due to this error: ", dialogs.Messages.Single())
     End Sub
 
     <Theory>
@@ -108,6 +116,7 @@ Public Class FtpTests
         Using server As New FtpServer
             Directory.CreateDirectory(server.Root & "/public_html/sub")
             File.WriteAllText(server.Root & "/public_html/index.html", "<p>remote</p>")
+            File.WriteAllText(server.Root & "/public_html/gone.html", "")
             Directory.CreateDirectory(Site)
             File.WriteAllText(Site & "/upload.txt", "local")
             Dim download As String = Path.Combine(Path.GetTempPath(), name & ".html")
@@ -134,6 +143,10 @@ Public Class FtpTests
                                dialogs.ChooseFile(download)
                                ft.ftpfiles.Items.Cast(Of ListViewItem).Single(Function(i) i.Text = "index.html").Selected = True
                                ft.ExButton5.PerformClick()
+                               File.Delete(server.Root & "/public_html/gone.html")
+                               dialogs.ChooseFile(Path.Combine(Path.GetTempPath(), name & "-gone.html"))
+                               ft.ftpfiles.Items.Cast(Of ListViewItem).Single(Function(i) i.Text = "gone.html").Selected = True
+                               ft.ExButton5.PerformClick()
                                dialogs.Type("newdir")
                                ft.ExButton4.PerformClick()
                                For Each remote As String In {"upload.txt", "newdir"}
@@ -149,7 +162,7 @@ Public Class FtpTests
 
             Assert.True(laidOut)
             Assert.True(dialogs.Answered.OfType(Of FileTransfer).Single().IsDisposed)
-            Assert.Equal({"index.html", "sub"}, listed)
+            Assert.Equal({"gone.html", "index.html", "sub"}, listed)
             Assert.EndsWith("public_html/sub", browsed(0))
             Assert.True(upShown)
             Assert.Equal("local", uploaded)
@@ -158,6 +171,7 @@ Public Class FtpTests
             Assert.False(File.Exists(server.Root & "/public_html/upload.txt"))
             Assert.False(Directory.Exists(server.Root & "/public_html/newdir"))
             Assert.Contains("Welcome to the FTP file center!", console)
+            Assert.Contains(console, Function(line) line.StartsWith("File download failed: "))
             Assert.Contains("upload.txt uploaded successfully to ftp://127.0.0.1:" & server.Port & "/public_html!", console)
             Assert.Contains("The folder newdir was created successfully!", console)
             Assert.Contains("upload.txt successfully deleted!", console)

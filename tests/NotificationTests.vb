@@ -27,6 +27,10 @@ Public Class NotificationTests
         Assert.False(main.MyNotifications(0).Mainbtn.Visible)
         bar.Mainbtn.PerformClick()
         Assert.True(clicked)
+        Dim given As Object = "none yet"
+        MainForm.NotifyUserWithArgument("No argument", picture, Sub(arg) given = arg, Nothing, "Go")
+        main.MyNotifications(0).Mainbtn.PerformClick()
+        Assert.Null(given)
     End Sub
 
     <Fact>

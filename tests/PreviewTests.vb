@@ -32,6 +32,10 @@ Public Class PreviewTests
         Dim preview As ExternalPreview = Application.OpenForms.OfType(Of ExternalPreview).Single()
         Assert.Equal(New Size(300, 300), preview.WebControl1.Size)
         Assert.Equal(New Uri(Editor.lasthtml), preview.WebControl1.Source)
+        ' A width that the window can't reach leaves it as narrow as it goes.
+        File.WriteAllText(Site & "/info.txt", File.ReadAllText(Site & "/info.txt").Replace("300,300", "0,250"))
+        main.ExternalPreviewToolStripMenuItem.PerformClick()
+        Assert.Equal(250, preview.WebControl1.Height)
     End Sub
 
     <Fact>

@@ -48,7 +48,7 @@ Public Class AddFile
             myedit.GetAllFiles(False)
             Me.Close()
         Catch ex As Exception
-
+            MsgBox("The file could not be added due to this error: " & vbNewLine & vbNewLine & ex.Message)
         End Try
     End Sub
 

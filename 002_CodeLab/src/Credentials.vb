@@ -32,71 +32,79 @@ Public Class Credentials
 
         Dim emailProvider As String = EmailUser(EmailUser.Length - 1)
 
-        Dim mailMessage As New MailMessage With {
-                    .From = New MailAddress(uname.Text)
-                }
-        mailMessage.To.Add("store.submissions@mailbox.example")
-        mailMessage.Subject = "Web Store Submission"
-        mailMessage.Body = "From: " + uname.Text
-
-
-        Dim attachment As System.Net.Mail.Attachment
-        attachment = New System.Net.Mail.Attachment(filepath)
-        mailMessage.Attachments.Add(attachment)
-
-        ' Port 587 is only a starting value, because every accepted provider sets its own port.
-        Dim Smptp As New SmtpClient With {
-            .Port = 587
-        }
-
-
-        Select Case emailProvider
-            Case "gmail.com"
-                Smptp.Host = "smtp.gmail.com"
-                Smptp.Port = 25
-            Case "yahoo.com"
-                Smptp.Host = "smtp.mail.yahoo.com"
-                Smptp.Port = 587
-            Case "hotmail.com"
-                Smptp.Host = "smtp.live.com"
-                Smptp.Port = 587
-            Case "live.com"
-                Smptp.Host = "smtp.live.com"
-                Smptp.Port = 587
-            Case "outlook.com"
-                Smptp.Host = "smtp.live.com"
-                Smptp.Port = 587
-            Case "aol.com"
-                Smptp.Host = "smtp.aol.com"
-                Smptp.Port = 465
-                ' AOL addresses end here, and nothing is sent.
-                MsgBox("Sorry! AOL is giving us errors. Please try an account supported by Gmail, Yahoo, Hotmail/Live/Outlook.com, Comcast, or Charter.", MsgBoxStyle.OkOnly, "Email failure")
-                Exit Sub
-            Case "charter.net"
-                Smptp.Host = "smtp.charter.net"
-                Smptp.Port = 25
-            Case "comcast.net"
-                Smptp.Host = "smtp.comcast.net"
-                Smptp.Port = 587
-            Case Else
+        ' The message and the client are disposed on every way out, which closes the attached
+        ' file.
+        Using mailMessage As New MailMessage
+            Try
+                mailMessage.From = New MailAddress(uname.Text)
+            Catch ex As FormatException
                 MsgBox("Invalid email address. Please enter one with an address of Gmail, Yahoo, Hotmail/Live/Outlook.com, Comcast, or Charter.", MsgBoxStyle.OkOnly, "Email failure")
                 Exit Sub
-        End Select
+            End Try
+            mailMessage.To.Add("store.submissions@mailbox.example")
+            mailMessage.Subject = "Web Store Submission"
+            mailMessage.Body = "From: " + uname.Text
 
-        Smptp.UseDefaultCredentials = False
-        ' The typed password is used here, not the protected copy in settings.
-        Smptp.Credentials = New System.Net.NetworkCredential(My.Settings.EmailAddress, pass.Text)
-        Smptp.EnableSsl = True
-        Try
-            ' The timeout is in milliseconds, so 10000 is ten seconds.
-            Smptp.Timeout = 10000
-            Smptp.Send(mailMessage)
-            MainForm.NotifyUser("Your extension has been submitted successfully!", My.Resources.puzzle, Nothing, "")
-            Me.Close()
-        Catch ex As Exception
-            ' The form stays open on failure so the user can correct the login and retry.
-            MsgBox("Send failure: " + ex.Message)
-        End Try
+
+            Dim attachment As System.Net.Mail.Attachment
+            attachment = New System.Net.Mail.Attachment(filepath)
+            mailMessage.Attachments.Add(attachment)
+
+            ' Port 587 is only a starting value, because every accepted provider sets its own port.
+            Using Smptp As New SmtpClient With {
+                .Port = 587
+            }
+
+
+                Select Case emailProvider.ToLower
+                    Case "gmail.com"
+                        Smptp.Host = "smtp.gmail.com"
+                        Smptp.Port = 25
+                    Case "yahoo.com"
+                        Smptp.Host = "smtp.mail.yahoo.com"
+                        Smptp.Port = 587
+                    Case "hotmail.com"
+                        Smptp.Host = "smtp.live.com"
+                        Smptp.Port = 587
+                    Case "live.com"
+                        Smptp.Host = "smtp.live.com"
+                        Smptp.Port = 587
+                    Case "outlook.com"
+                        Smptp.Host = "smtp.live.com"
+                        Smptp.Port = 587
+                    Case "aol.com"
+                        Smptp.Host = "smtp.aol.com"
+                        Smptp.Port = 465
+                        ' AOL addresses end here, and nothing is sent.
+                        MsgBox("Sorry! AOL is giving us errors. Please try an account supported by Gmail, Yahoo, Hotmail/Live/Outlook.com, Comcast, or Charter.", MsgBoxStyle.OkOnly, "Email failure")
+                        Exit Sub
+                    Case "charter.net"
+                        Smptp.Host = "smtp.charter.net"
+                        Smptp.Port = 25
+                    Case "comcast.net"
+                        Smptp.Host = "smtp.comcast.net"
+                        Smptp.Port = 587
+                    Case Else
+                        MsgBox("Invalid email address. Please enter one with an address of Gmail, Yahoo, Hotmail/Live/Outlook.com, Comcast, or Charter.", MsgBoxStyle.OkOnly, "Email failure")
+                        Exit Sub
+                End Select
+
+                Smptp.UseDefaultCredentials = False
+                ' The typed password is used here, not the protected copy in settings.
+                Smptp.Credentials = New System.Net.NetworkCredential(My.Settings.EmailAddress, pass.Text)
+                Smptp.EnableSsl = True
+                Try
+                    ' The timeout is in milliseconds, so 10000 is ten seconds.
+                    Smptp.Timeout = 10000
+                    Smptp.Send(mailMessage)
+                    MainForm.NotifyUser("Your extension has been submitted successfully!", My.Resources.puzzle, Nothing, "")
+                    Me.Close()
+                Catch ex As Exception
+                    ' The form stays open on failure so the user can correct the login and retry.
+                    MsgBox("Send failure: " + ex.Message)
+                End Try
+            End Using
+        End Using
     End Sub
 
     Private Sub Credentials_Load(sender As Object, e As EventArgs) Handles MyBase.Load

@@ -45,7 +45,7 @@ Public Class CustomProgressBar
 
     Public Property BorderColor() As Color
         Get
-            Return Color.Transparent
+            Return _bordercolor
         End Get
         Set(ByVal NValue As Color)
             _bordercolor = NValue
@@ -68,11 +68,15 @@ Public Class CustomProgressBar
 
         e.Graphics.SmoothingMode = Drawing2D.SmoothingMode.HighQuality
         e.Graphics.Clear(BackColor)
-        e.Graphics.DrawRectangle(New Pen(BorderColor), paintrectangle)
-        e.Graphics.FillRectangle(New SolidBrush(BackColor), paintrectangle)
-        ' Fill width is Width / 100 times the progress, capped at 100. At Width 308 and Progress
-        ' 50 the fill is 154 pixels; 150 also fills all 308.
-        e.Graphics.FillRectangle(New SolidBrush(ProgressColor), New Rectangle(New Point(0, 0), New Size(Width / 100 * IIf(Progress > 100, 100, Progress), Height)))
-        e.Graphics.DrawString(TextDisplayed, Font, New SolidBrush(TextColor), New Point(Width / 2, Height / 2), New StringFormat() With {.Alignment = StringAlignment.Center, .LineAlignment = StringAlignment.Center})
+        ' The pen, brushes and format made for this paint are disposed after it.
+        Using borderPen As New Pen(BorderColor), backBrush As New SolidBrush(BackColor), progressBrush As New SolidBrush(ProgressColor), textBrush As New SolidBrush(TextColor),
+              format As New StringFormat() With {.Alignment = StringAlignment.Center, .LineAlignment = StringAlignment.Center}
+            e.Graphics.DrawRectangle(borderPen, paintrectangle)
+            e.Graphics.FillRectangle(backBrush, paintrectangle)
+            ' Fill width is Width / 100 times the progress, capped at 100. At Width 308 and Progress
+            ' 50 the fill is 154 pixels; 150 also fills all 308.
+            e.Graphics.FillRectangle(progressBrush, New Rectangle(New Point(0, 0), New Size(Width / 100 * IIf(Progress > 100, 100, Progress), Height)))
+            e.Graphics.DrawString(TextDisplayed, Font, textBrush, New Point(Width / 2, Height / 2), format)
+        End Using
     End Sub
 End Class

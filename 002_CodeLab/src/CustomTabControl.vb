@@ -31,17 +31,20 @@ Public Class CustomTabControl
             If SelectedIndex = index Then
                 ' The selected tab gets a vertical white-to-control gradient, while the others are
                 ' filled flat.
-                e.Graphics.FillRectangle(New Drawing2D.LinearGradientBrush(GetTabRect(index),
-                                                                           Color.White,
-                                                                           SystemColors.Control,
-                                                                           90F),
-                                         GetTabRect(index))
+                Using gradient As New Drawing2D.LinearGradientBrush(GetTabRect(index),
+                                                                    Color.White,
+                                                                    SystemColors.Control,
+                                                                    90F)
+                    e.Graphics.FillRectangle(gradient, GetTabRect(index))
+                End Using
                 ' Height + 2 carries the outline past the tab's bottom edge.
                 e.Graphics.DrawRectangle(Pens.Black, New Rectangle(GetTabRect(index).Location, New Size(GetTabRect(index).Width - 1, GetTabRect(index).Height + 2)))
                 ' The icon sits 5 pixels into its tab and the caption starts at 25, past the
                 ' 21-pixel icon. For example, tab 2 with ItemSize.Width 120 puts its icon at x =
-                ' 245.
-                e.Graphics.DrawImage(Functions.ResizeImage(My.Resources.AirBrowse, New Size(21, 19), True), New Point(index * ItemSize.Width + 5, 6))
+                ' 245. The resized copy is a new picture each time, disposed after drawing.
+                Using small As Image = Functions.ResizeImage(My.Resources.AirBrowse, New Size(21, 19), True)
+                    e.Graphics.DrawImage(small, New Point(index * ItemSize.Width + 5, 6))
+                End Using
                 ' The caption box is the tab width minus 32, and long captions end with an
                 ' ellipsis.
                 e.Graphics.DrawString(TabPages.Item(index).Text,
@@ -51,9 +54,11 @@ Public Class CustomTabControl
                                                      New Size(GetTabRect(index).Width - 32, 32)),
                                       stringFormat)
             Else
-                e.Graphics.FillRectangle(New SolidBrush(SystemColors.Control), GetTabRect(index))
+                e.Graphics.FillRectangle(SystemBrushes.Control, GetTabRect(index))
                 e.Graphics.DrawRectangle(Pens.Black, New Rectangle(GetTabRect(index).Location, New Size(GetTabRect(index).Width - 1, GetTabRect(index).Height + 2)))
-                e.Graphics.DrawImage(Functions.ResizeImage(My.Resources.AirBrowse, New Size(21, 19), True), New Point(index * ItemSize.Width + 5, 6))
+                Using small As Image = Functions.ResizeImage(My.Resources.AirBrowse, New Size(21, 19), True)
+                    e.Graphics.DrawImage(small, New Point(index * ItemSize.Width + 5, 6))
+                End Using
                 e.Graphics.DrawString(TabPages.Item(index).Text,
                                        Font,
                                        Brushes.Black,
@@ -63,6 +68,7 @@ Public Class CustomTabControl
             End If
 
         Next
+        stringFormat.Dispose()
 
     End Sub
 

@@ -10,16 +10,19 @@ Public Class ExternalPreview
             ' Fix the border before measuring, since changing the border style changes the client
             ' area the docked control fills.
             Me.FormBorderStyle = Windows.Forms.FormBorderStyle.FixedSingle
-            Dim inc As Integer
+            Dim inc, last As Integer
             If size.Width > WebControl1.Width Then
                 inc = 1
             Else
                 inc = -1
             End If
             ' The docked control follows the form one pixel per step until it has the size asked
-            ' for, so 800 gives a control 800 wide.
+            ' for, so 800 gives a control 800 wide. Where the form can grow or shrink no further,
+            ' as for a width of 0, it stops at the nearest size it can have.
             While WebControl1.Width <> size.Width
+                last = Me.Width
                 Me.Width = Me.Width + inc
+                If Me.Width = last Then Exit While
             End While
 
             If size.Height > WebControl1.Height Then
@@ -28,7 +31,9 @@ Public Class ExternalPreview
                 inc = -1
             End If
             While WebControl1.Height <> size.Height
+                last = Me.Height
                 Me.Height = Me.Height + inc
+                If Me.Height = last Then Exit While
             End While
         Else
             Me.FormBorderStyle = Windows.Forms.FormBorderStyle.Sizable
@@ -38,14 +43,16 @@ Public Class ExternalPreview
         Me.WebControl1.Source = New Uri(url)
         If size <> Nothing Then 'Set sizw for preview
             Me.FormBorderStyle = Windows.Forms.FormBorderStyle.FixedSingle
-            Dim inc As Integer
+            Dim inc, last As Integer
             If size.Width > WebControl1.Width Then
                 inc = 1
             Else
                 inc = -1
             End If
             While WebControl1.Width <> size.Width
+                last = Me.Width
                 Me.Width = Me.Width + inc
+                If Me.Width = last Then Exit While
             End While
 
             If size.Height > WebControl1.Height Then
@@ -54,7 +61,9 @@ Public Class ExternalPreview
                 inc = -1
             End If
             While WebControl1.Height <> size.Height
+                last = Me.Height
                 Me.Height = Me.Height + inc
+                If Me.Height = last Then Exit While
             End While
         Else
             Me.FormBorderStyle = Windows.Forms.FormBorderStyle.Sizable

@@ -30,23 +30,23 @@ Public Class FTPCreateDialog
             Return False
         Else
 
-            If Directory.Exists(MainForm.FTPDirPath & "\" & nametxt.Text) Then
-                Dim r = MsgBox("Information for this FTP site already exists and will be overwritten! Proceed?", MsgBoxStyle.Question + MsgBoxStyle.YesNo)
-                If r = MsgBoxResult.No Then
-                    Return False
-                End If
-            Else
-                Directory.CreateDirectory(MainForm.FTPDirPath & "\" & nametxt.Text)
-            End If
-
             Try
+                If Directory.Exists(MainForm.FTPDirPath & "\" & nametxt.Text) Then
+                    Dim r = MsgBox("Information for this FTP site already exists and will be overwritten! Proceed?", MsgBoxStyle.Question + MsgBoxStyle.YesNo)
+                    If r = MsgBoxResult.No Then
+                        Return False
+                    End If
+                Else
+                    Directory.CreateDirectory(MainForm.FTPDirPath & "\" & nametxt.Text)
+                End If
+
                 Dim path As String = MainForm.FTPDirPath & "\" & nametxt.Text & "\info.txt"
 
                 File.WriteAllText(path, nametxt.Text & Environment.NewLine & host.Text & Environment.NewLine & uname.Text & Environment.NewLine & pass.Text & Environment.NewLine & port.Text)
                 MainForm.NotifyUser("The FTP Site """ & nametxt.Text & """ was created successfully!", My.Resources.FTP, Nothing, "")
             Catch ex As Exception
                 MsgBox("FTP Site creation failed due to this error: " & vbNewLine & vbNewLine & ex.ToString)
-
+                Return False
             End Try
             Return True
         End If

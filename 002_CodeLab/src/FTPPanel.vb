@@ -14,13 +14,21 @@ Public Class FTPPanel
     End Sub
     Private Sub WebsitePanel_Paint(sender As System.Object, e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
 
-        Dim sf2 As New StringFormat
-        sf2.Alignment = StringAlignment.Near
-        sf2.LineAlignment = StringAlignment.Center
-        sf2.Trimming = StringTrimming.EllipsisCharacter
+        Using sf2 As New StringFormat
+            sf2.Alignment = StringAlignment.Near
+            sf2.LineAlignment = StringAlignment.Center
+            sf2.Trimming = StringTrimming.EllipsisCharacter
 
-        e.Graphics.DrawString(myname, myfont, Brushes.Black, New RectangleF(New Point(3, 3), New Size(275, Me.Height - 6)), sf2)
+            e.Graphics.DrawString(myname, myfont, Brushes.Black, New RectangleF(New Point(3, 3), New Size(275, Me.Height - 6)), sf2)
+        End Using
         e.Graphics.DrawLine(Pens.Silver, 0, Me.Height - 1, Me.Width, Me.Height - 1) 'draw line
+    End Sub
+
+    ''' <summary>
+    ''' The panel's own font goes with it, as the list is made anew.
+    ''' </summary>
+    Private Sub FTPPanel_Disposed(sender As Object, e As EventArgs) Handles Me.Disposed
+        myfont.Dispose()
     End Sub
 
     Private Sub ExButton2_Click(sender As System.Object, e As System.EventArgs) Handles ExButton2.Click

@@ -159,32 +159,32 @@ Public Class FileTransfer
         If save.ShowDialog <> Windows.Forms.DialogResult.Cancel Then
             newFile = save.FileName
             WriteToConsole("Sending download request...")
-            Dim request As FtpWebRequest = DirectCast(WebRequest.Create(fileurl), FtpWebRequest)
-            request.Credentials = New NetworkCredential(myftp.username, myftp.password)
-            request.Method = WebRequestMethods.Ftp.DownloadFile
+            Try
+                Dim request As FtpWebRequest = DirectCast(WebRequest.Create(fileurl), FtpWebRequest)
+                request.Credentials = New NetworkCredential(myftp.username, myftp.password)
+                request.Method = WebRequestMethods.Ftp.DownloadFile
 
-            Using response As FtpWebResponse = DirectCast(request.GetResponse(), FtpWebResponse)
-                Using responseStream As Stream = response.GetResponseStream()
-                    Using fs As FileStream = File.Create(newFile)
-                        Dim buffer As Byte() = New Byte(2048 - 1) {}
-                        ' The stream is copied in 2048-byte chunks until Read returns 0.
-                        Dim read As Integer = responseStream.Read(buffer, 0, 2048)
-                        Try
+                Using response As FtpWebResponse = DirectCast(request.GetResponse(), FtpWebResponse)
+                    Using responseStream As Stream = response.GetResponseStream()
+                        Using fs As FileStream = File.Create(newFile)
+                            Dim buffer As Byte() = New Byte(2048 - 1) {}
+                            ' The stream is copied in 2048-byte chunks until Read returns 0.
+                            Dim read As Integer = responseStream.Read(buffer, 0, 2048)
                             While read > 0
                                 fs.Write(buffer, 0, read)
                                 read = responseStream.Read(buffer, 0, 2048)
                             End While
                             WriteToConsole(fileurl.Substring(fileurl.LastIndexOf("/") + 1) & " downloaded successfully to " & Path.GetDirectoryName(save.FileName))
-                        Catch ex As Exception
-                            WriteToConsole("File download failed: " & ex.Message)
-                            ' On failure this returns without refreshing, and the Using blocks
-                            ' still close the response and the file.
-                            Return
-                        End Try
-                        GetFTPItems(lastftpdir)
+                        End Using
                     End Using
                 End Using
-            End Using
+            Catch ex As Exception
+                WriteToConsole("File download failed: " & ex.Message)
+                ' On failure, a refused request among them, this returns without refreshing, and
+                ' the Using blocks have closed the response and the file.
+                Return
+            End Try
+            GetFTPItems(lastftpdir)
         End If
     End Sub
 
@@ -213,7 +213,7 @@ Public Class FileTransfer
                 WriteToConsole("Response recieved from " & url)
 
                 Using reader As New StreamReader(response.GetResponseStream())
-                    While reader.Peek() > -1
+                    While Not reader.EndOfStream
                         Dim line As String = reader.ReadLine()
 
                         If Not String.IsNullOrWhiteSpace(line) And line <> "." And line <> ".." Then
@@ -277,15 +277,15 @@ Public Class FileTransfer
             request.UseBinary = True
             request.Method = WebRequestMethods.Ftp.UploadFile
 
-            Dim sourceStream As FileStream = File.OpenRead(selectedFile)
-            ' The whole file is read into memory and sent in a single write.
-            fileContents = New Byte(sourceStream.Length - 1) {}
-            sourceStream.Read(fileContents, 0, fileContents.Length)
-            sourceStream.Close()
+            Using sourceStream As FileStream = File.OpenRead(selectedFile)
+                ' The whole file is read into memory and sent in a single write.
+                fileContents = New Byte(sourceStream.Length - 1) {}
+                sourceStream.Read(fileContents, 0, fileContents.Length)
+            End Using
 
-            Dim requestStream As Stream = request.GetRequestStream()
-            requestStream.Write(fileContents, 0, fileContents.Length)
-            requestStream.Close()
+            Using requestStream As Stream = request.GetRequestStream()
+                requestStream.Write(fileContents, 0, fileContents.Length)
+            End Using
             WriteToConsole(selectedFile.Substring(selectedFile.LastIndexOf("\") + 1) & " uploaded successfully to " & lastftpdir & "!")
         Catch ex As Exception
             WriteToConsole("File upload failed: " & ex.Message)
@@ -392,7 +392,7 @@ Public Class FileTransfer
         ' name is.
         Dim foldername As String = InputBox("What do you want to name this folder?", "CodeLab")
         If Not String.IsNullOrWhiteSpace(foldername) Then
-            If Not ftpfiles.FindItemWithText(foldername) Is Nothing Then
+            If ftpfiles.Items.Cast(Of ListViewItem).Any(Function(i) i.Text = foldername) Then
                 MsgBox("There is already a folder named " & foldername & "! Please try again!")
                 Exit Sub
             End If

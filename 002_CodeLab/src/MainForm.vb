@@ -44,7 +44,12 @@ Namer:  name = InputBox("What do you want to name your website?", "CodeLab", "My
             MsgBox("You already have a Website by this name. Please choose a different name or go to the Website Manager to delete it!")
             GoTo Namer
         End If
-        Directory.CreateDirectory(MainDirPath & "\" & name)
+        Try
+            Directory.CreateDirectory(MainDirPath & "\" & name)
+        Catch ex As Exception
+            MsgBox("The website could not be created due to this error: " & vbNewLine & vbNewLine & ex.Message)
+            GoTo Namer
+        End Try
         File.WriteAllText(MainDirPath & "\" & name & "\" & "index.html", DefaultHTML)
         File.WriteAllText(MainDirPath & "\" & name & "\" & "main.css", DefaultCSS)
         File.WriteAllText(MainDirPath & "\" & name & "\" & "script.js", DefaultJS)
@@ -68,7 +73,12 @@ Namer:  name = InputBox("What do you want to name your extension?", "CodeLab", "
             MsgBox("You already have a project by this name. Please choose a different name or go to the Website Manager to delete it!")
             GoTo Namer
         End If
-        Directory.CreateDirectory(MainDirPath & "\" & name)
+        Try
+            Directory.CreateDirectory(MainDirPath & "\" & name)
+        Catch ex As Exception
+            MsgBox("The extension could not be created due to this error: " & vbNewLine & vbNewLine & ex.Message)
+            GoTo Namer
+        End Try
         Dim vset As New ExtensionTypeChooser
         Dim type As String = ""
         If vset.ShowDialog() <> Windows.Forms.DialogResult.Cancel Then
@@ -96,6 +106,9 @@ Namer:  name = InputBox("What do you want to name your extension?", "CodeLab", "
 
             mytab.TabPages.Add(tp)
             mytab.SelectedTab = tp
+        Else
+            ' Cancelling the type leaves no empty folder that would take the name.
+            Directory.Delete(MainDirPath & "\" & name)
         End If
 
     End Sub
@@ -538,6 +551,7 @@ Namer:  name = InputBox("What do you want to name your extension?", "CodeLab", "
                     zip1.Save(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile) & "\AppData\Local\MelvaTra_Config" & "\extensions\" & File.ReadAllLines(SelectedWebsiteTab.dirpath & "\info.txt")(0) & ".zip")
                 Catch ex As Exception
                     MsgBox("The extension could not be copied due to this error: " & vbNewLine & vbNewLine & ex.ToString)
+                    Return
                 End Try
             End Using
             Using zip As Ionic.Zip.ZipFile = New Ionic.Zip.ZipFile(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile) & "\AppData\Local\MelvaTra_Config" & "\extensions\" & File.ReadAllLines(SelectedWebsiteTab.dirpath & "\info.txt")(0) & ".zip")
@@ -642,8 +656,8 @@ Namer:  name = InputBox("What do you want to name your extension?", "CodeLab", "
                         Dim html As String = reader.ReadToEnd
                         Dim doc As New HtmlAgilityPack.HtmlDocument
                         doc.LoadHtml(html)
-                        Dim online As Integer = doc.GetElementbyId("codelab-version").InnerHtml.Replace(".", "")
-                        Dim [mine] As Integer = AppVersion.Replace(".", "")
+                        Dim online As New Version(doc.GetElementbyId("codelab-version").InnerHtml)
+                        Dim [mine] As New Version(AppVersion)
                         If online > [mine] Then
                             NotifyUser("CodeLab just got better! Click to the right to update!", My.Resources.codelab_icon, AddressOf UpdateCodeLab, "Update now!")
                         End If

@@ -63,11 +63,11 @@ Public Class NotificationBar
     End Sub
 
     Private Sub Mainbtn_Click(sender As Object, e As EventArgs) Handles Mainbtn.Click
-        ' A non-Nothing Argument selects the Action(Of Object) set by the five-argument
-        ' constructor; otherwise the plain Action runs.
-        If Argument IsNot Nothing Then
+        ' The Action(Of Object) set by the five-argument constructor gets the Argument, even a
+        ' Nothing one; otherwise the plain Action runs, where there is one.
+        If actwarg IsNot Nothing Then
             actwarg.Invoke(Argument)
-        Else
+        ElseIf act IsNot Nothing Then
             act.Invoke()
         End If
         AnimateClose()

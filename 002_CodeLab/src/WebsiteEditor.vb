@@ -143,7 +143,7 @@ Public Class WebsiteEditor
                         htmltb.BringToFront()
                     Else
                         ' Files with other extensions open only after the user confirms.
-                        If MsgBox("This file is not normally edited manually edited! Would you like to edit it anyway (beware if anything gets corrupted)?", MsgBoxStyle.YesNo Or MsgBoxStyle.Critical Or MsgBoxStyle.Question) = MsgBoxResult.Yes Then
+                        If MsgBox("This file is not normally edited manually edited! Would you like to edit it anyway (beware if anything gets corrupted)?", MsgBoxStyle.YesNo Or MsgBoxStyle.Question) = MsgBoxResult.Yes Then
                             currentfile = n.myfullpath
                             If currentfile.EndsWith(".html") Or currentfile.EndsWith(".htm") Then
                                 lasthtml = currentfile
@@ -209,7 +209,7 @@ Public Class WebsiteEditor
             chromebrowser.WebSession.ClearCache()
             ' If the control already shows this page it is reloaded, skipping the cache; otherwise
             ' it navigates to the page.
-            If Not chromebrowser.Source.ToString = lasthtml Then
+            If Not chromebrowser.Source = New Uri(lasthtml) Then
                 chromebrowser.Source = New Uri(lasthtml)
             Else
                 chromebrowser.Reload(True)

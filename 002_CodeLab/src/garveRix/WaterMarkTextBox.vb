@@ -57,9 +57,12 @@ Namespace garveRix
         Protected Overrides Sub OnPaint(ByVal args As System.Windows.Forms.PaintEventArgs)
             If waterMarkTextEnabled Then
                 SetStyle(ControlStyles.AllPaintingInWmPaint Or ControlStyles.OptimizedDoubleBuffer, True)
-                Dim wmFont As New Font(Font.FontFamily, Font.Size, Font.Style, Font.Unit)
-                Dim wmBrush As New SolidBrush(WaterMarkColor)
-                args.Graphics.DrawString(If(waterMarkTextEnabled, WaterMarkText, Text), wmFont, If(waterMarkTextEnabled, New SolidBrush(WaterMarkColor), New SolidBrush(ForeColor)), New Rectangle(0, 0, Width, Height), New StringFormat() With {.LineAlignment = IIf(Multiline, StringAlignment.Near, StringAlignment.Center), .Trimming = StringTrimming.EllipsisCharacter})
+                ' The font, brush and format made for this paint are disposed after it.
+                Using wmFont As New Font(Font.FontFamily, Font.Size, Font.Style, Font.Unit),
+                      wmBrush As New SolidBrush(If(waterMarkTextEnabled, WaterMarkColor, ForeColor)),
+                      wmFormat As New StringFormat() With {.LineAlignment = IIf(Multiline, StringAlignment.Near, StringAlignment.Center), .Trimming = StringTrimming.EllipsisCharacter}
+                    args.Graphics.DrawString(If(waterMarkTextEnabled, WaterMarkText, Text), wmFont, wmBrush, New Rectangle(0, 0, Width, Height), wmFormat)
+                End Using
             End If
             MyBase.OnPaint(args)
             args.Graphics.DrawRectangle(Pens.DimGray, New Rectangle(0, 0, Width - 1, Height - 1))
@@ -87,7 +90,9 @@ Namespace garveRix
         Sub EnableWaterMark()
             ' WaterMarkLocked only blocks showing the hint; hiding it still runs.
             If Not WaterMarkLocked Then
-                ' Snapshot of the current font, restored when the hint is hidden.
+                ' Snapshot of the current font, restored when the hint is hidden. The one it
+                ' replaces is disposed.
+                If oldFont IsNot Nothing Then oldFont.Dispose()
                 oldFont = New Font(Font.FontFamily, Font.Size, Font.Style, Font.Unit)
                 SetStyle(ControlStyles.UserPaint, True)
                 waterMarkTextEnabled = True
@@ -107,6 +112,7 @@ Namespace garveRix
 
         Private Sub WaterMark_FontChanged(ByVal sender As Object, ByVal args As System.EventArgs)
             If waterMarkTextEnabled Then
+                If oldFont IsNot Nothing Then oldFont.Dispose()
                 oldFont = New Font(Font.FontFamily, Font.Size, Font.Style, Font.Unit)
                 Refresh()
             End If
