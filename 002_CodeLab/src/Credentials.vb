@@ -3,6 +3,10 @@ Imports System.Security.Cryptography
 
 Public Class Credentials
     Public filepath As String
+    ''' <summary>
+    ''' Shown for an address that can't be written or whose provider isn't supported.
+    ''' </summary>
+    Private Const InvalidAddress As String = "Invalid email address. Please enter one with an address of Gmail, Yahoo, Hotmail/Live/Outlook.com, Comcast, or Charter."
     Private Sub ExButton1_Click(sender As Object, e As EventArgs) Handles ExButton1.Click
         If String.IsNullOrWhiteSpace(uname.Text) Or String.IsNullOrWhiteSpace(pass.Text) Then
             MsgBox("You must fill in all the boxes!")
@@ -38,7 +42,7 @@ Public Class Credentials
             Try
                 mailMessage.From = New MailAddress(uname.Text)
             Catch ex As FormatException
-                MsgBox("Invalid email address. Please enter one with an address of Gmail, Yahoo, Hotmail/Live/Outlook.com, Comcast, or Charter.", MsgBoxStyle.OkOnly, "Email failure")
+                MsgBox(InvalidAddress, MsgBoxStyle.OkOnly, "Email failure")
                 Exit Sub
             End Try
             mailMessage.To.Add("store.submissions@mailbox.example")
@@ -85,7 +89,7 @@ Public Class Credentials
                         Smptp.Host = "smtp.comcast.net"
                         Smptp.Port = 587
                     Case Else
-                        MsgBox("Invalid email address. Please enter one with an address of Gmail, Yahoo, Hotmail/Live/Outlook.com, Comcast, or Charter.", MsgBoxStyle.OkOnly, "Email failure")
+                        MsgBox(InvalidAddress, MsgBoxStyle.OkOnly, "Email failure")
                         Exit Sub
                 End Select
 
