@@ -58,7 +58,7 @@ Public Class AppCreateForm
         End Using
     End Sub
 
-    Private Sub Form1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub AppCreateForm_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         If Not IO.Directory.Exists(Path) Then
             IO.Directory.CreateDirectory(Path)
         End If

@@ -87,7 +87,7 @@ Public Class ExtensionInfo
             Close()
         End If
     End Sub
-    Private Sub TextBox1_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles WaterMarkTextBox3.KeyPress, WaterMarkTextBox4.KeyPress
+    Private Sub SizeBoxes_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles WaterMarkTextBox3.KeyPress, WaterMarkTextBox4.KeyPress
         ' Only backspace (8) and the digits 0-9 (48-57) get through.
         If Asc(e.KeyChar) <> 8 Then
             If Asc(e.KeyChar) < 48 Or Asc(e.KeyChar) > 57 Then

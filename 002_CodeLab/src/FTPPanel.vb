@@ -12,7 +12,7 @@ Public Class FTPPanel
         myname = mypath.Substring(mypath.LastIndexOfAny({"\"c, "/"c}) + 1)
         myfont = New Font("open sans", 13)
     End Sub
-    Private Sub WebsitePanel_Paint(sender As System.Object, e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
+    Private Sub FTPPanel_Paint(sender As System.Object, e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
 
         Using sf2 As New StringFormat
             sf2.Alignment = StringAlignment.Near

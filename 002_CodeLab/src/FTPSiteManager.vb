@@ -1,7 +1,7 @@
 Imports System.IO
 
 Public Class FTPSiteManager
-    Private Sub Website_Manager_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub FTPSiteManager_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         GetFTPWebsites()
     End Sub
 

@@ -71,7 +71,7 @@ Public Class InsertElement
         End If
     End Sub
 
-    Private Sub imagefile_CheckedChanged(sender As Object, e As EventArgs) Handles uselocalimg.CheckedChanged
+    Private Sub uselocalimg_CheckedChanged(sender As Object, e As EventArgs) Handles uselocalimg.CheckedChanged
         If uselocalimg.Checked = False Then
             imgimages.Enabled = False
             imgurls.ReadOnly = False
@@ -92,7 +92,7 @@ Public Class InsertElement
         End If
     End Sub
 
-    Private Sub TextBox1_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles imgwidth.KeyPress, imgheight.KeyPress, vidheight.KeyPress, vidwidth.KeyPress
+    Private Sub SizeBoxes_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles imgwidth.KeyPress, imgheight.KeyPress, vidheight.KeyPress, vidwidth.KeyPress
         ' Only the digits 0 to 9 (codes 48 to 57) and backspace (8) get through typing.
         If (Asc(e.KeyChar) <> 8) Then
             If (Asc(e.KeyChar) < 48 Or Asc(e.KeyChar) > 57) Then

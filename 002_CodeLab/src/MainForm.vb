@@ -188,7 +188,7 @@ Namer:  name = InputBox("What do you want to name your extension?", "CodeLab", "
         AddBlankProject()
     End Sub
 
-    Private Sub PictureBox1_Click(sender As System.Object, e As System.EventArgs) Handles createpb.Click
+    Private Sub createpb_Click(sender As System.Object, e As System.EventArgs) Handles createpb.Click
         Dim ntd As New NewProjDialog
         If ntd.ShowDialog <> Windows.Forms.DialogResult.Cancel Then
             If ntd.type = 0 Then
@@ -213,7 +213,7 @@ Namer:  name = InputBox("What do you want to name your extension?", "CodeLab", "
         End If
     End Sub
 
-    Private Sub PictureBox2_Click(sender As System.Object, e As System.EventArgs) Handles openpb.Click
+    Private Sub openpb_Click(sender As System.Object, e As System.EventArgs) Handles openpb.Click
         OpenWebsiteManager()
     End Sub
 
@@ -532,7 +532,7 @@ Namer:  name = InputBox("What do you want to name your extension?", "CodeLab", "
         End With
     End Sub
 
-    Private Sub ExportExtensionToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles ToMelvaTraToolStripMenuItem.Click
+    Private Sub ToMelvaTraToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles ToMelvaTraToolStripMenuItem.Click
         If Not Directory.Exists(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile) & "\AppData\Local\MelvaTra_Config") Then
             MsgBox("MelvaTra is not installed!")
             Exit Sub
@@ -575,7 +575,7 @@ Namer:  name = InputBox("What do you want to name your extension?", "CodeLab", "
         End Try
     End Sub
 
-    Private Sub ToMelvaTraWebStoremayNotShowImmediatlyToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles towebstoretoolstripitem.Click
+    Private Sub towebstoretoolstripitem_Click(sender As System.Object, e As System.EventArgs) Handles towebstoretoolstripitem.Click
         Using zip1 As Ionic.Zip.ZipFile = New Ionic.Zip.ZipFile()
             zip1.AddDirectory(SelectedWebsiteTab.dirpath)
             Try

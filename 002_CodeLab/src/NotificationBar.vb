@@ -100,7 +100,7 @@ Public Class NotificationBar
         AnimationTimerClose.Enabled = True
     End Sub
 
-    Private Sub AnimationTimer_Tick(sender As Object, e As EventArgs) Handles AnimationTimerOpen.Tick
+    Private Sub AnimationTimerOpen_Tick(sender As Object, e As EventArgs) Handles AnimationTimerOpen.Tick
         If Me.Height < 31 Then
             Me.Height = Me.Height + 6
         Else

@@ -98,13 +98,13 @@ Public Class WebsiteEditor
         End If
     End Sub
 
-    Private Sub ExButton1_Click(sender As Object, e As EventArgs) Handles chromebtn.Click
+    Private Sub chromebtn_Click(sender As Object, e As EventArgs) Handles chromebtn.Click
         chromebrowser.BringToFront()
         UpdateBrowsers()
         chromebrowser.Reload(True)
     End Sub
 
-    Private Sub ExButton2_Click(sender As Object, e As EventArgs) Handles iebtn.Click
+    Private Sub iebtn_Click(sender As Object, e As EventArgs) Handles iebtn.Click
         iebrowser.BringToFront()
         UpdateBrowsers()
     End Sub
@@ -117,7 +117,7 @@ Public Class WebsiteEditor
         SplitContainer1.Panel1Collapsed = True
     End Sub
 
-    Private Sub ExButton1_Click_1(sender As Object, e As EventArgs) Handles ExButton1.Click
+    Private Sub ExButton1_Click(sender As Object, e As EventArgs) Handles ExButton1.Click
         AddFileRoot()
     End Sub
 
@@ -234,7 +234,7 @@ Public Class WebsiteEditor
         End If
     End Sub
 
-    Private Sub ExButton2_Click_1(sender As Object, e As EventArgs) Handles ExButton2.Click
+    Private Sub ExButton2_Click(sender As Object, e As EventArgs) Handles ExButton2.Click
         DirectCast(Me.ParentForm, MainForm).RemoveTab(DirectCast(Me.Parent, TabPage))
     End Sub
 
