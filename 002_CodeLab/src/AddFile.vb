@@ -23,22 +23,22 @@ Public Class AddFile
             ' The path is the folder, a backslash, the typed name and the chosen extension, e.g.
             ' "site" + "\" + "index" + ".html". An existing file is never overwritten.
             If IO.File.Exists(mypath & "\" & TextBox1.Text + ComboBox1.SelectedItem) = False Then
-                Dim stringk As String = ""
+                Dim defaulttext As String = ""
                 ' Cases follow the order of the extension list, so .php and .txt files start
                 ' empty.
                 Select Case ComboBox1.SelectedIndex
                     Case 0
-                        stringk = MainForm.DefaultHTML
+                        defaulttext = MainForm.DefaultHTML
                     Case 1
-                        stringk = MainForm.DefaultCSS
+                        defaulttext = MainForm.DefaultCSS
                     Case 2
-                        stringk = MainForm.DefaultJS
+                        defaulttext = MainForm.DefaultJS
                     Case 3
-                        stringk = ""
+                        defaulttext = ""
                     Case 4
-                        stringk = ""
+                        defaulttext = ""
                 End Select
-                IO.File.WriteAllText(mypath & "\" & TextBox1.Text + ComboBox1.SelectedItem, stringk)
+                IO.File.WriteAllText(mypath & "\" & TextBox1.Text + ComboBox1.SelectedItem, defaulttext)
             Else
                 MsgBox("A file by this name already exists! Please delete it or change this file's name!")
                 Exit Sub

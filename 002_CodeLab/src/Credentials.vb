@@ -55,52 +55,52 @@ Public Class Credentials
             mailMessage.Attachments.Add(attachment)
 
             ' Port 587 is only a starting value, because every accepted provider sets its own port.
-            Using Smptp As New SmtpClient With {
+            Using smtp As New SmtpClient With {
                 .Port = 587
             }
 
 
                 Select Case emailProvider.ToLower
                     Case "gmail.com"
-                        Smptp.Host = "smtp.gmail.com"
-                        Smptp.Port = 25
+                        smtp.Host = "smtp.gmail.com"
+                        smtp.Port = 25
                     Case "yahoo.com"
-                        Smptp.Host = "smtp.mail.yahoo.com"
-                        Smptp.Port = 587
+                        smtp.Host = "smtp.mail.yahoo.com"
+                        smtp.Port = 587
                     Case "hotmail.com"
-                        Smptp.Host = "smtp.live.com"
-                        Smptp.Port = 587
+                        smtp.Host = "smtp.live.com"
+                        smtp.Port = 587
                     Case "live.com"
-                        Smptp.Host = "smtp.live.com"
-                        Smptp.Port = 587
+                        smtp.Host = "smtp.live.com"
+                        smtp.Port = 587
                     Case "outlook.com"
-                        Smptp.Host = "smtp.live.com"
-                        Smptp.Port = 587
+                        smtp.Host = "smtp.live.com"
+                        smtp.Port = 587
                     Case "aol.com"
-                        Smptp.Host = "smtp.aol.com"
-                        Smptp.Port = 465
+                        smtp.Host = "smtp.aol.com"
+                        smtp.Port = 465
                         ' AOL addresses end here, and nothing is sent.
                         MsgBox("Sorry! AOL is giving us errors. Please try an account supported by Gmail, Yahoo, Hotmail/Live/Outlook.com, Comcast, or Charter.", MsgBoxStyle.OkOnly, "Email failure")
                         Exit Sub
                     Case "charter.net"
-                        Smptp.Host = "smtp.charter.net"
-                        Smptp.Port = 25
+                        smtp.Host = "smtp.charter.net"
+                        smtp.Port = 25
                     Case "comcast.net"
-                        Smptp.Host = "smtp.comcast.net"
-                        Smptp.Port = 587
+                        smtp.Host = "smtp.comcast.net"
+                        smtp.Port = 587
                     Case Else
                         MsgBox(InvalidAddress, MsgBoxStyle.OkOnly, "Email failure")
                         Exit Sub
                 End Select
 
-                Smptp.UseDefaultCredentials = False
+                smtp.UseDefaultCredentials = False
                 ' The typed password is used here, not the protected copy in settings.
-                Smptp.Credentials = New System.Net.NetworkCredential(My.Settings.EmailAddress, pass.Text)
-                Smptp.EnableSsl = True
+                smtp.Credentials = New System.Net.NetworkCredential(My.Settings.EmailAddress, pass.Text)
+                smtp.EnableSsl = True
                 Try
                     ' The timeout is in milliseconds, so 10000 is ten seconds.
-                    Smptp.Timeout = 10000
-                    Smptp.Send(mailMessage)
+                    smtp.Timeout = 10000
+                    smtp.Send(mailMessage)
                     MainForm.NotifyUser("Your extension has been submitted successfully!", My.Resources.puzzle, Nothing, "")
                     Me.Close()
                 Catch ex As Exception

@@ -26,15 +26,13 @@ Public Class FTPSiteManager
         ' narrower than the list when there are more than six FTP sites, otherwise 2.
         For Each b As String In IO.Directory.GetDirectories(MainForm.FTPDirPath)
             If Directory.GetDirectories(MainForm.FTPDirPath).Length > 6 Then
-                Dim Val As New FTPPanel(b)
-                Val.Width = FlowLayoutPanel1.Width - 17
-                Dim AddToPanel As FTPPanel = Val
-                FlowLayoutPanel1.Controls.Add(AddToPanel)
+                Dim panel As New FTPPanel(b)
+                panel.Width = FlowLayoutPanel1.Width - 17
+                FlowLayoutPanel1.Controls.Add(panel)
             Else
-                Dim Val As New FTPPanel(b)
-                Val.Width = FlowLayoutPanel1.Width - 2
-                Dim AddToPanel As FTPPanel = Val
-                FlowLayoutPanel1.Controls.Add(AddToPanel)
+                Dim panel As New FTPPanel(b)
+                panel.Width = FlowLayoutPanel1.Width - 2
+                FlowLayoutPanel1.Controls.Add(panel)
             End If
         Next
 
