@@ -169,10 +169,10 @@ Public Class FileTransfer
                         Using fs As FileStream = File.Create(newFile)
                             Dim buffer As Byte() = New Byte(2048 - 1) {}
                             ' The stream is copied in 2048-byte chunks until Read returns 0.
-                            Dim read As Integer = responseStream.Read(buffer, 0, 2048)
+                            Dim read As Integer = responseStream.Read(buffer, 0, buffer.Length)
                             While read > 0
                                 fs.Write(buffer, 0, read)
-                                read = responseStream.Read(buffer, 0, 2048)
+                                read = responseStream.Read(buffer, 0, buffer.Length)
                             End While
                             WriteToConsole(fileurl.Substring(fileurl.LastIndexOf("/") + 1) & " downloaded successfully to " & Path.GetDirectoryName(save.FileName))
                         End Using
@@ -269,7 +269,6 @@ Public Class FileTransfer
                 Return
             End If
             Dim fileContents As Byte()
-            Dim filename As String = Path.GetFileName(selectedFile)
             ' The target URL is the current remote folder plus the local file name.
             Dim request As FtpWebRequest = DirectCast(WebRequest.Create(lastftpdir & "/" & selectedFile.Substring(selectedFile.LastIndexOf("\") + 1)), FtpWebRequest)
             request.Credentials = New NetworkCredential(myftp.username, myftp.password)

@@ -162,7 +162,7 @@ Public Class InsertElement
                         tagletter = "h2"
                 End Select
                 ' Verdana at 10 points gives style="font-family:Verdana;font-size:10pt".
-                Clipboard.SetText("<" & tagletter & " style=""font-family:" & txtfont.Font.FontFamily.Name.ToString & ";font-size:" & txtfont.Font.Size.ToString & "pt"">" & txttext.Text & "</" & tagletter & ">")
+                Clipboard.SetText("<" & tagletter & " style=""font-family:" & txtfont.Font.FontFamily.Name & ";font-size:" & txtfont.Font.Size.ToString & "pt"">" & txttext.Text & "</" & tagletter & ">")
 
             Case Is = 1
                 If String.IsNullOrWhiteSpace(vidurl.Text) Then

@@ -468,7 +468,7 @@ Namer:  name = InputBox("What do you want to name your extension?", "CodeLab", "
                 extsize.Height = File.ReadAllLines(SelectedWebsiteTab.dirpath & "\info.txt")(4).Split(",")(1)
             End If
             If Not Application.OpenForms("ExternalPreview") Is Nothing Then
-                CType(Application.OpenForms("ExternalPreview"), ExternalPreview).UpdatePage(SelectedWebsiteTab.lasthtml, IIf(extsize = Nothing, Nothing, extsize))
+                CType(Application.OpenForms("ExternalPreview"), ExternalPreview).UpdatePage(SelectedWebsiteTab.lasthtml, extsize)
                 Application.OpenForms("ExternalPreview").Show()
                 Application.OpenForms("ExternalPreview").BringToFront()
             Else
